@@ -103,6 +103,19 @@ Public Class Download_File
         DownloadStartTime = Now()
     End Sub
 
+    Private Sub _Downloader_AmountDownloadedChanged(iNewProgress As Long)
+        Dim Elapsed As TimeSpan = Now() - DownloadStartTime
+        Dim Rate As Long = 0
+        If FileSize > 0 Then ProgBar.Value = CInt(Math.Min(ProgBar.Maximum, iNewProgress * ProgBar.Maximum \ FileSize))
+        If Elapsed.TotalSeconds > 0 Then Rate = CLng(iNewProgress * 8 / Elapsed.TotalSeconds)
+        Download_Rates_of_Threads(Thread_number) = Rate
+        If Rate > 0 Then Download_Ticks_Remaining(Thread_number) = TimeSpan.FromSeconds((FileSize - iNewProgress) * 8 / Rate)
+        lblProgress.Text = FormatFileSize(iNewProgress, False) & " of " & FormatFileSize(FileSize, False)
+        Ratexxx.Text = FormatFileSize(Rate, True) & "it/sec"
+        If Cancel_Button.Text <> "Close" Then Diftime.Text = Download_Ticks_Remaining(Thread_number).ToString("hh\:mm\:ss")
+        Application.DoEvents()
+    End Sub
+
     Private Sub _Downloader_FileDownloadCompletes() Handles _Downloader.FileDownloadCompletes
         Dim ZERO_ticks As TimeSpan = New TimeSpan(0)
         ProgBar.Value = ProgBar.Maximum

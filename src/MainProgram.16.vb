@@ -9,9 +9,6 @@ Imports System.Reflection
 Imports System.IO.Compression
 
 Partial Module MainProgram
-    Public Const Melnetia_Update_List_version_DATE As Double = 86814987020294432
-    Public Const BritenixW81VersionFile As String = "http://patch-portal.example/version/BRITENIX_W81.txt"
-    Public Const britenix_special As String = "http://patch-portal.example/"
 
     Public Sub Compress_File(ByRef Reference_file As String)
         Dim lastSQL As DateTime

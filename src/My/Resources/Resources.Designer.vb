@@ -112,6 +112,13 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend ReadOnly Property Jallevel_Update_Checker1() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Jallevel_Update_Checker1", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
         Friend ReadOnly Property Komms_Update_Checker1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Komms_Update_Checker1", resourceCulture)

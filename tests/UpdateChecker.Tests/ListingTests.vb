@@ -1,0 +1,31 @@
+''' <summary>
+''' Reading a DISM package listing, as Sub Main does before the check run.
+''' </summary>
+Public Class ListingTests
+    Private Shared ReadOnly DataFolder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+
+    <Fact>
+    Public Sub Good_listing_gives_rows_KBs_and_foundation()
+        Dim ErrorText As String = ""
+        FoundationTypeInp = 0
+        Assert.True(Read_Listing(Path.Combine(DataFolder, "packages_w81_x64.txt"), ErrorText), ErrorText)
+        Assert.Equal(8, DataLines)
+        Assert.Equal(W81x64, FoundationTypeInp)
+        Assert.Equal("Professional", InputEditionName)
+        Assert.Equal(2919355L, PackInput(3).KB)
+        Assert.Equal("6.3.1.14", PackInput(3).VersionText)
+        Assert.Equal("x64", PackInput(3).Plattform)
+        Assert.True(PackInput(6).LDR_Pack)
+        Assert.Equal(2976978L, PackInput(6).KB)
+        Assert.Equal("BAD", PackInput(7).StatusOfPack)
+        Assert.Equal(-1234567L, PackInput(7).KB)
+    End Sub
+
+    <Fact>
+    Public Sub Broken_header_gives_the_parser_message()
+        Dim ErrorText As String = ""
+        Assert.False(Read_Listing(Path.Combine(DataFolder, "packages_bad_header.txt"), ErrorText))
+        Assert.StartsWith("Bad File Format", ErrorText)
+        Assert.Contains("at line 11", ErrorText)
+    End Sub
+End Class
