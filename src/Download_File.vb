@@ -13,6 +13,7 @@ Imports Microsoft.VisualBasic
 ''' </summary>
 Public Class Download_File
     Dim DownloadStartTime As DateTime
+    Dim ShownAt As DateTime
     Dim FileSize As Long
     ''' <summary>
     ''' Thread_number indexes the shared Download_Rates_of_Threads and Download_Ticks_Remaining
@@ -105,6 +106,10 @@ Public Class Download_File
 
     Private Sub _Downloader_AmountDownloadedChanged(iNewProgress As Long)
         Dim Elapsed As TimeSpan = Now() - DownloadStartTime
+        ' Shown five times a second: every 512 bytes slowed the download and, under Mono, raced
+        ' the other threads' drawing.
+        If (Now() - ShownAt).TotalMilliseconds < 200 And iNewProgress < FileSize Then Exit Sub
+        ShownAt = Now()
         Dim Rate As Long = 0
         If FileSize > 0 Then ProgBar.Value = CInt(Math.Min(ProgBar.Maximum, iNewProgress * ProgBar.Maximum \ FileSize))
         If Elapsed.TotalSeconds > 0 Then Rate = CLng(iNewProgress * 8 / Elapsed.TotalSeconds)
@@ -113,7 +118,10 @@ Public Class Download_File
         lblProgress.Text = FormatFileSize(iNewProgress, False) & " of " & FormatFileSize(FileSize, False)
         Ratexxx.Text = FormatFileSize(Rate, True) & "it/sec"
         If Cancel_Button.Text <> "Close" Then Diftime.Text = Download_Ticks_Remaining(Thread_number).ToString("hh\:mm\:ss")
-        Application.DoEvents()
+        ' Under Mono the download threads' windows must not draw their text at the same time.
+        SyncLock Download_Rates_of_Threads
+            Application.DoEvents()
+        End SyncLock
     End Sub
 
     Private Sub _Downloader_FileDownloadCompletes() Handles _Downloader.FileDownloadCompletes
@@ -177,7 +185,11 @@ Public Class Download_File
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        Application.DoEvents()
+        SyncLock Download_Rates_of_Threads
+            Application.DoEvents()
+        End SyncLock
+        ' Mono's ShowDialog disables every open form, this one too when it was shown before.
+        If Me.Modal Then Me.Enabled = True
         ' A value of 1 in the global abort flag closes every download dialog.
         If Equals(cancel_all_downloads, 1) Then
             cmdDownload.Enabled = False

@@ -1111,7 +1111,11 @@ Public Class Get_Output_Options
         Download_File_thread = False
         Dim my_thread_number As Integer = URL_and_filepath.thread_number
 
-        Dim myDownloadfrm As New Download_File
+        Dim myDownloadfrm As Download_File
+        ' One window at a time: Mono's text drawing is not thread-safe (see Download_File).
+        SyncLock Download_Rates_of_Threads
+            myDownloadfrm = New Download_File
+        End SyncLock
         Try
 
             Dim check_details As Boolean = False
@@ -1243,6 +1247,8 @@ Public Class Get_Output_Options
             ' therefore
             ' Problems: if you cancel a download and the download started in auto mode ==> window is not visible
             thread_position(my_thread_number) = myDownloadfrm.Location
+            ' Mono ignores Close on a form that another thread's dialog has disabled.
+            myDownloadfrm.Enabled = True
             myDownloadfrm.Close()
         End Try
 

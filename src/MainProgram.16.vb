@@ -278,6 +278,8 @@ New_version_found:
         End While
 
         For x As Integer = 1 To i
+            PackInput(super_ADD(x)).Down_load_path2 = ""
+            PackInput(super_ADD(x)).Down_load_path3 = ""
             If PackInput(super_ADD(x)).filename = new_name Then
                 PackInput(super_ADD(x)).filename = old_name
                 PackInput(super_ADD(x)).Down_load_path1 = ""

@@ -40,6 +40,7 @@ Partial Module MainProgram
             Error_mess.ShowDialog()
             End
         End If
+        build_download_links()
     End Sub
 
     ''' <summary>

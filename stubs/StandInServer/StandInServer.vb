@@ -78,7 +78,7 @@ Public Class StandInServer
                 End If
                 Console.WriteLine(requestLine & " -> " & head.Substring(9, 3) & " " & length)
                 Dim headBytes() As Byte = System.Text.Encoding.ASCII.GetBytes(
-                    head & "Content-Length: " & length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                    head & "Content-Length: " & length & vbCrLf & "Connection: close" & vbCrLf & "Proxy-Connection: close" & vbCrLf & vbCrLf)
                 stream.Write(headBytes, 0, headBytes.Length)
                 If length > 0 Then
                     Using body As System.IO.FileStream = System.IO.File.OpenRead(file)
