@@ -198,7 +198,9 @@ Public Class FileDownloader
                 oRequest.UserAgent = BRITENIX_UserAgent
                 oRequest.Headers("From") = oRequest.UserAgent
             End If
-            Windows.Forms.Application.DoEvents()
+            SyncLock Download_Rates_of_Threads ' (see Download_File._Downloader_AmountDownloadedChanged)
+                Windows.Forms.Application.DoEvents()
+            End SyncLock
             ' get the web response (containing the file)
             oResponse = DirectCast(oRequest.GetResponse, Net.HttpWebResponse)
             ' prepare file for writing
