@@ -28,4 +28,18 @@ Public Class ListingTests
         Assert.StartsWith("Bad File Format", ErrorText)
         Assert.Contains("at line 11", ErrorText)
     End Sub
+
+    <Fact>
+    Public Sub Reference_listing_parses_as_a_file_does()
+        Dim PackRef(1000) As Package
+        Dim Lines As Long, FType As Integer, Language As String = "", Words(4) As String, EnglishLP As Boolean
+        Dim ErrorText As String = "", Edition As String = ""
+        Get_Data_From_File("", Lines, PackRef, FType, Language, Words, EnglishLP, "ReferenceFile ", ErrorText, Edition,
+                           Global.UpdateChecker.My.Resources.w81_x64_Ref.Split(vbCr))
+        Assert.Equal("", ErrorText)
+        Assert.Equal(W81x64, FType)
+        Assert.Equal("Professional", Edition)
+        Assert.Equal(326L, Lines)
+        Assert.DoesNotContain(PackRef.Skip(1).Take(CInt(Lines)), Function(p) p.KB <= 0)
+    End Sub
 End Class
