@@ -234,6 +234,35 @@ Partial Module MainProgram
                     Case WinMan
                         XX_Found = (.Is_Other_Addition_update _
                             And .Is_Other_Addition_name = XX_text)
+                    ' The feature boxes of getop2.
+                    Case "IIS"
+                        XX_Found = .Is_IIS_update
+                    Case "MSMQ"
+                        XX_Found = .Is_MSMQ_update
+                    Case "NFS"
+                        XX_Found = .Is_NFS_update
+                    Case "SNMP"
+                        XX_Found = .Is_SNMP_update
+                    Case "SUA"
+                        XX_Found = .Is_SUA_update
+                    Case "NET35"
+                        XX_Found = .Is_NET35_update
+                    Case "GroupP"
+                        XX_Found = .Is_GroupP_update
+                    Case "VMdriver"
+                        XX_Found = .Is_VMDriver_update
+                    Case "Cluster"
+                        XX_Found = .Is_Cluster_update
+                    Case "Hyper-V"
+                        XX_Found = .Is_HyperV_update
+                    Case "remoteFX"
+                        XX_Found = .Is_RemoteFx_update
+                    Case "WMP"
+                        XX_Found = .Is_wmp_Network_sharing_update
+                    Case "Embedded"
+                        XX_Found = .Is_Embedded_update
+                    Case "Driver"
+                        XX_Found = .Is_Driver_update
                 End Select
 
                 If XX_Found Then

@@ -118,6 +118,12 @@ Partial Module MainProgram
         Return False
     End Function
 
+    ''' <summary>
+    ''' Gives each package of PackInput(1 to Datalines) its status against PackRef(1 to DataLinesRef),
+    ''' both sorted: "OK", "REMOVE" when superseded (a newer version in the reference, DISM's
+    ''' "Superseded" state, or known to a KB table but no longer in the reference), "unknown" when no
+    ''' table knows it. "BAD" stays. The Is_…_update flags are set on the way.
+    ''' </summary>
     Public Sub Check_version_status_of_pack(ByRef PackRef() As Package, DataLinesRef As Integer,
                                             Datalines As Integer)
 
@@ -134,13 +140,35 @@ Partial Module MainProgram
                     "nocheck", "nocheck",
                     PackRef, 1, DataLinesRef, Download_State,
                     Processed_Version)
+            ' An LDR package whose KB the reference holds only in its GDR form is found by that form.
+            If Processed_Version = 0 And PackInput(k).LDR_Pack Then
+                Ret_code = FindFirst(Math.Abs(PackInput(k).KB), Mid(PackInput(k).Name, Len("BF_") + 1), "nocheck", "nocheck",
+                                     PackRef, 1, DataLinesRef, Download_State, Processed_Version)
+            End If
+            Dim Known As Boolean = Set_Update_Flags(PackInput(k))
 
+            With PackInput(k)
             Select Case Processed_Version
-                Case 1
-
+                Case Is > 0
+                    ' PackRef is sorted, so Ret_code is the newest version the reference holds.
+                    .higher_version_exists = CompVersion(.Version, PackRef(Ret_code).Version) < 0
+                    .Is_Superseded = .higher_version_exists Or .State = "Superseded"
                 Case 0
+                    ' A package a KB table knows but the reference no longer holds is superseded.
+                    .Is_Superseded = Known
 
             End Select
+            ' Permanent and resource updates are never removed as superseded.
+            If .StatusOfPack = "BAD" Then
+            ElseIf Processed_Version = 0 And Not Known Then
+                .StatusOfPack = "unknown"
+            ElseIf .Is_Superseded And Not In_Table(Permanent_update, NumberOfPermanent_updates, .KB) And
+                   Not In_Table(Resources_update, NumberOfResources_updates, .KB) Then
+                .StatusOfPack = "REMOVE"
+            Else
+                .StatusOfPack = "OK"
+            End If
+            End With
         Next k
     End Sub
 
