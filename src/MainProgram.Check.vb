@@ -22,8 +22,11 @@ Partial Module MainProgram
             End
         End If
 
-        ' getop2's Load shows getop1 beside it; the counters are filled once both have loaded.
+        ' getop2's Load shows getop1 too; getop1 then goes on its left. The counters are filled once
+        ' both have loaded.
         getop2.Show()
+        getop1.Location = New Point(Math.Max(0, (Screen.PrimaryScreen.WorkingArea.Width - getop1.Width - getop2.Width) \ 2), getop2.Top)
+        getop2.Left = getop1.Right
         Cal_counters(PackInput, DataLines)
         Do Until JaClicked Or NeinClicked Or getop1.IsDisposed Or getop2.IsDisposed
             Application.DoEvents()
