@@ -1311,16 +1311,15 @@ Pack_is_verified:
                 Next
 
 
-                ' The first matching add-on KB wins. Other_Addition_is_installed is set here for
-                ' every file type, but the per-add-on flags and Other_Addition_Txt change only for
-                ' non-reference files.
+                ' The first matching add-on KB wins. Other_Addition_is_installed, the per-add-on
+                ' flags and Other_Addition_Txt change only for non-reference files.
                 For i = 1 To NumberOfOther_Addition_updates
                     If (Math.Abs(MyPack.KB) = Other_Addition_Updates(i).kb) Then
                         MyPack.Is_Other_Addition_update = True
                         MyPack.Is_Other_Addition_name = Other_Addition_Updates(i).name
-                        Other_Addition_is_installed = True
 
                         If FileType <> "ReferenceFile " Then
+                            Other_Addition_is_installed = True
                             Select Case Other_Addition_Updates(i).name
                                 Case BrowserChoice
                                     BrowserChoice_is_installed = True

@@ -18,6 +18,37 @@ Public Class CheckTests
     End Function
 
     <Fact>
+    Public Sub Check_of_a_W81_x64_listing_gives_statuses_super_ADD_and_counters()
+        Dim FileIn As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "packages_w81_x64_check.txt")
+        Dim ErrorText As String = ""
+        Dim Status = Function(KB As Long) String.Join(",", PackInput.Skip(1).Take(DataLines).Where(Function(X) X.KB = KB).Select(Function(X) X.StatusOfPack))
+        Get_IE11_Updates()
+        Get_IE12_Updates()
+        Get_Other_Addition_Updates()
+        Other_Addition_is_installed = False
+        Assert.True(Read_Listing(FileIn, ErrorText), ErrorText)
+        Assert.Equal("", Prepare_Check(FileIn))
+        getop2.Show()
+        Assert.Equal("No Other Additions found", getop1.Other_Addition_TEXT.Text)
+        Assert.True(getop1.Check_for_RSAT.Enabled And Not getop1.Check_for_RSAT.Checked)
+        Assert.Equal("OK", Status(2693643))
+        Apply_Check_Options()
+        getop2.Hide()
+        getop1.Hide()
+
+        ' An RSAT update while RSAT is left unchecked, and one the reference has in a newer version.
+        Assert.Equal("REMOVE", Status(2693643))
+        Assert.Equal("ADD,REMOVE", Status(2898785))
+        Assert.Equal("OK/GDR,OK/LDR", Status(3000850))
+        Assert.Equal({"OK", "BAD", "unknown", "ADD"}, {Status(2919355), Status(-1234567), Status(9999999), Status(5014011)})
+        Dim ToAdd = Enumerable.Range(1, DataLines).Where(Function(K) PackInput(K).StatusOfPack.Contains("ADD") Or PackInput(K).StatusOfPack = "BAD")
+        Assert.Equal(ToAdd, super_ADD.Skip(1).Take(Updates_to_Add))
+        Assert.Equal(0, super_ADD(Updates_to_Add + 1))
+        Assert.Equal({"8", "326", (ToAdd.Count - 1).ToString, "2", "1"},
+                     {getop2.DataLines.Text, getop2.DataLinesRef.Text, getop2.New_NUM.Text, getop2.Removed_NUM.Text, getop2.Num_of_Bad_Found.Text})
+    End Sub
+
+    <Fact>
     Public Sub Unchecked_feature_removes_installed_and_drops_added_packages()
         Foundation_is_Server = False
         Dim P() As Package = {Pack0, Pack(2923122, "2923122", "OK"), Pack(2929930, "2929930", "ADD"),
