@@ -58,7 +58,7 @@ Partial Module MainProgram
             Case W81x64 : RefText = My.Resources.w81_x64_Ref
             Case W81x86 : RefText = My.Resources.w81_x86_Ref
             Case W81arm : RefText = My.Resources.w81_arm_Ref
-            Case W2012R2core : RefText = My.Resources.w2012R2_Core_Ref
+            Case W2012R2core : RefText = If(InputEditionName = "ServerDatacenter", My.Resources.w2012R2_DataCenter_Ref, My.Resources.w2012R2_Core_Ref)
             Case W2012R2server, W2012R2MPS : RefText = My.Resources.w2012R2_DataCenter_Ref
             Case W2012R2HyperV : RefText = My.Resources.w2012R2_HyperV_Ref
             Case W2012R2Foundation : RefText = My.Resources.w2012R2_Foundation_Ref
