@@ -94,7 +94,7 @@ Partial Module MainProgram
         getop2.FoundationRef.Text = getop1.FoundationRef.Text
         getop2.DataLines.Text = DataLines
         getop2.DataLinesRef.Text = DataLinesRef
-        getop1.Outputfilename.Text = FileIn
+        getop2.Action_Text.Text = "Checking the package listing:"
         getop2.Outputfilename.Text = FileIn
 
         ' Set after the reference is read: the parser also sets the client and arm flags there.
@@ -109,7 +109,8 @@ Partial Module MainProgram
         Foundation_is_Cluster_Server_Possible = Foundation_is_Server
         Foundation_is_HyperV_Possible = Foundation_is_x64 And Not Foundation_is_PE
         Foundation_is_VMDriver_Possible = Not Foundation_is_arm And Not Foundation_is_PE
-        ' Boot and recovery images are never the running system.
+        ' Boot and recovery images are never the running system, and a listing never asks to add
+        ' all its updates again.
         DVD_Image = Foundation_is_PE
         readd_ALL = False
         Pending_updates_exists = Check_for_pending_updates(PackInput, DataLines)
@@ -175,6 +176,7 @@ Partial Module MainProgram
                     DataLines += 1
                     PackInput(DataLines) = PackRef(j)
                     PackInput(DataLines).Is_added_from_Ref = True
+                    PackInput(DataLines).State = ""
                     PackInput(DataLines).StatusOfPack = "ADD"
                 End If
             End With
