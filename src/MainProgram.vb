@@ -492,7 +492,8 @@ retry:
 
     ''' <summary>
     ''' Builds one .cmd from a resource template. Type is "Normal", "LDR", "Manual" or "SCC", and
-    ''' DVD_PATH is used only when DVD_Image is True.
+    ''' DVD_PATH is used only when DVD_Image is True. A part after "_" (as in "Normal_2") names a
+    ''' further script of that type, with its own subfolder.
     ''' </summary>
     Sub Create_Updater_cmd(ByVal type As String, _
                            ByVal DVD_PATH As String)
@@ -507,26 +508,26 @@ retry:
         ' containing such characters is therefore altered in the script.
         Dim AsciiEncoding As New System.Text.ASCIIEncoding() 'this gets around file encoding problem
 
-        Select Case UCase(type)
+        Select Case UCase(type.Split("_"c)(0))
             Case "NORMAL", "LDR", "MANUAL"
 
                 getout.Outputfilename.Text = getout.Working_Folder.Text + "\" + "update_" + type + ".cmd"
-                ' The resource is chosen case-sensitively, unlike the Select above. Only exactly
-                ' "Normal" and "Manual" get their own templates; "LDR" and any other casing of the
-                ' three names use Update_LDR. The same type text also names the output file and
-                ' its subfolder.
-                If type = "Normal" Then
-                    inputstrings = My.Resources.Update_Normal.Split(ControlChars.NewLine)
-                ElseIf type = "Manual" Then
-                    inputstrings = My.Resources.Update_Manual.Split(ControlChars.NewLine)
+                ' The resource is chosen case-sensitively, unlike the Select above. Only types
+                ' starting with exactly "Normal" or "Manual" get their own templates; "LDR" and any
+                ' other casing of the three names use Update_LDR. The same type text also names the
+                ' output file and its subfolder.
+                If type.StartsWith("Normal") Then
+                    inputstrings = My.Resources.Update_Normal.Split({ControlChars.NewLine}, StringSplitOptions.None)
+                ElseIf type.StartsWith("Manual") Then
+                    inputstrings = My.Resources.Update_Manual.Split({ControlChars.NewLine}, StringSplitOptions.None)
                 Else
-                    inputstrings = My.Resources.Update_LDR.Split(ControlChars.NewLine)
+                    inputstrings = My.Resources.Update_LDR.Split({ControlChars.NewLine}, StringSplitOptions.None)
                 End If
 
             Case "SCC"
 
                 getout.Outputfilename.Text = getout.Working_Folder.Text + "\" + "StartComponentCleanup.cmd"
-                inputstrings = My.Resources.StartComponentCleanup.Split(ControlChars.NewLine)
+                inputstrings = My.Resources.StartComponentCleanup.Split({ControlChars.NewLine}, StringSplitOptions.None)
         End Select
 
         If inputstrings.Length = 0 Then
