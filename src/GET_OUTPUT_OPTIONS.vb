@@ -57,7 +57,7 @@ Public Class Get_Output_Options
     ''' </summary>
     Dim thread_position(10) As Point
 
-    Private Sub Get_Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Friend Sub Get_Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The scroll size is set on the first Load only, as later loads would shrink it again.
         ' Example: with CurrentAutoScaleDimensions.Height 96, the height shrinks by 0.25 * 96 + 18
         ' = 42 pixels.

@@ -40,6 +40,7 @@ Partial Module MainProgram
             Error_mess.ShowDialog()
             End
         End If
+        Run_Output()
     End Sub
 
     ''' <summary>

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Reading a DISM package listing, as Sub Main does before the check run.
 ''' </summary>
+<Collection("MainProgram")>
 Public Class ListingTests
     Private Shared ReadOnly DataFolder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
 
