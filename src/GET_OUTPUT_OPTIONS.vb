@@ -380,8 +380,9 @@ Public Class Get_Output_Options
             MaxNumberofUpdates.Visible = True
             limit_text.Visible = True
         Else
+            ' Saved only while the box is enabled, so a forced-off state is not stored as the choice.
+            If Limit_to_75.Enabled Then Old_Limit_to_75_Checked = Limit_to_75.Checked
             Limit_to_75.Enabled = False
-            Old_Limit_to_75_Checked = Limit_to_75.Checked
             Limit_to_75.Checked = False
             Limit_to_75.Visible = False
             MaxNumberofUpdates.Visible = False

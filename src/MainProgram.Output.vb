@@ -18,7 +18,7 @@ Partial Module MainProgram
         getout.Testlauf.Text = "Select Output Options"
         getout.Show()
         Wait_for_getout()
-        If Not JaClicked Then End
+        If getout.DialogResult <> DialogResult.OK Then End
 
         ' The image's folder is not known to the program, so for an image the scripts take it as
         ' their first argument.
@@ -30,10 +30,13 @@ Partial Module MainProgram
     End Sub
 
     ''' <summary>
-    ''' Pumps messages until OK or Cancel is clicked or the form is closed.
+    ''' Pumps messages until getout's OK (which sets its DialogResult with JaClicked) or its Cancel
+    ''' (which closes it with NeinClicked). JaClicked and NeinClicked alone would also answer to the
+    ''' buttons of the overview forms.
     ''' </summary>
     Private Sub Wait_for_getout()
-        Do While Not JaClicked And Not NeinClicked And getout.Visible
+        getout.DialogResult = DialogResult.None
+        Do While getout.Visible And getout.DialogResult <> DialogResult.OK
             Application.DoEvents()
             System.Threading.Thread.Sleep(10)
         Loop
@@ -90,7 +93,6 @@ Partial Module MainProgram
         If getout.Create_Outputfile_Notepad.Checked Or getout.Create_Outputfile_Excel.Checked Then Write_Outputfile()
         If getout.Create_Updater.Checked Or getout.Create_copier.Checked Then Write_Updates(DVD_PATH)
         If getout.Create_Remover.Checked Then Write_Remover(DVD_PATH)
-        getout.Action_Text.Text = "Done :"
     End Sub
 
     ''' <summary>

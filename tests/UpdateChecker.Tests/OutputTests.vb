@@ -70,6 +70,27 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub Copier_and_updater_wait_for_both_folders_and_the_limit_comes_back()
+        Dim Folder As String = SetUp(Pack(3000850, "ADD"))
+        File.WriteAllText(Path.Combine(Folder, "repo", "Windows8.1-KB3000850-x64.msu"), "x")
+        getout.Repo_Folder.Text = ""
+        getout.Working_Folder.Text = ""
+        getout.Create_Updater.Checked = True
+        getout.Limit_to_75.Checked = True
+        KB5014025_is_Installed = True
+        getout.Testlauf.Text = "Select Output Options"
+        getout.Get_Options_Load(getout, EventArgs.Empty)
+        Assert.False(getout.Create_Updater.Enabled)
+        getout.Repo_Folder.Text = Path.Combine(Folder, "repo")
+        Assert.Equal("No files missing", getout.Repo_Folder_not_found.Text)
+        Assert.False(getout.Create_copier.Enabled)
+        Assert.StartsWith("create working folder", getout.Create_Copier_error.Text)
+        getout.Working_Folder.Text = Path.Combine(Folder, "work")
+        Assert.True(getout.Create_Updater.Checked)
+        Assert.True(getout.Limit_to_75.Checked)
+    End Sub
+
+    <Fact>
     Public Sub Output_file_for_Excel_lists_the_rows_and_can_skip_OK()
         Dim Folder As String = SetUp(Pack(2919355, "OK"), Pack(3000850, "REMOVE"), Pack(3000851, "OK/ADD"))
         getout.Create_Outputfile_Excel.Checked = True
