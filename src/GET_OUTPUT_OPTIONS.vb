@@ -177,8 +177,8 @@ Public Class Get_Output_Options
                         End If
 
                         ' Remembered so Check_enable_copier knows whether it may enable this box
-                        ' again.
-                        Me.we_can_enable_Check_for_KB5014025 = Check_for_KB5014025.Enabled
+                        ' again; checking it above may already have disabled it.
+                        Me.we_can_enable_Check_for_KB5014025 = KB2919355_is_Installed
                     End If
                 End If
 
@@ -303,11 +303,6 @@ Public Class Get_Output_Options
         Static Create_copier_old_Enabled As Boolean
         Static Do_not_copy_pending_updates_checked As Boolean
 
-        ' Counts are refreshed first unless this handler was raised from inside Check_Repository.
-        If Not Iam_in_Check_Repository Then
-            Check_Repository()
-        End If
-
         ' Exclusive KB5014025 run: no remover, with copier and updater forced on and every pending
         ' update allowed to be copied.
         If Check_for_KB5014025.Checked Then
@@ -350,6 +345,11 @@ Public Class Get_Output_Options
             Create_copier.Checked = Create_copier_checked
 
             do_not_copy_pending_updates.Checked = Do_not_copy_pending_updates_checked
+        End If
+        ' Counts are refreshed after the states are saved, unless this handler was raised from
+        ' inside Check_Repository: the refresh can uncheck the box, and that restores them.
+        If Not Iam_in_Check_Repository Then
+            Check_Repository()
         End If
         ' recheck everything
         Updates_to_Add_x()

@@ -70,14 +70,16 @@ Public Class OutputTests
     End Sub
 
     <Fact>
-    Public Sub Copier_and_updater_wait_for_both_folders_and_the_limit_comes_back()
-        Dim Folder As String = SetUp(Pack(3000850, "ADD"))
-        File.WriteAllText(Path.Combine(Folder, "repo", "Windows8.1-KB3000850-x64.msu"), "x")
+    Public Sub Enable_rules_wait_for_both_folders_then_offer_KB5014025_exclusive()
+        Dim Folder As String = SetUp(Pack(5014025, "ADD"))
+        File.WriteAllText(Path.Combine(Folder, "repo", "Windows8.1-KB5014025-x64.msu"), "x")
         getout.Repo_Folder.Text = ""
         getout.Working_Folder.Text = ""
         getout.Create_Updater.Checked = True
         getout.Limit_to_75.Checked = True
-        KB5014025_is_Installed = True
+        getout.Create_Remover.Checked = True
+        KB2919355_is_Installed = True
+        KB5014025_is_Installed = False
         getout.Testlauf.Text = "Select Output Options"
         getout.Get_Options_Load(getout, EventArgs.Empty)
         Assert.False(getout.Create_Updater.Enabled)
@@ -86,6 +88,10 @@ Public Class OutputTests
         Assert.False(getout.Create_copier.Enabled)
         Assert.StartsWith("create working folder", getout.Create_Copier_error.Text)
         getout.Working_Folder.Text = Path.Combine(Folder, "work")
+        Assert.True(getout.Check_for_KB5014025.Enabled And getout.Check_for_KB5014025.Checked)
+        Assert.False(getout.Create_Remover.Enabled)
+        getout.Check_for_KB5014025.Checked = False
+        Assert.True(getout.Create_Remover.Enabled And getout.Create_Remover.Checked)
         Assert.True(getout.Create_Updater.Checked)
         Assert.True(getout.Limit_to_75.Checked)
     End Sub
