@@ -80,6 +80,12 @@ Public Class OutputTests
         getout.Create_Remover.Checked = True
         KB2919355_is_Installed = True
         KB5014025_is_Installed = False
+        Pending_updates_exists = False
+        Number_of_BAD_input_Packages = 0
+        RTM_FILES_FOUND = False
+        Pending_updates_exists = False
+        Number_of_BAD_input_Packages = 0
+        RTM_FILES_FOUND = False
         getout.Testlauf.Text = "Select Output Options"
         getout.Get_Options_Load(getout, EventArgs.Empty)
         Assert.False(getout.Create_Updater.Enabled)
