@@ -57,7 +57,7 @@ Public Class Get_Output_Options
     ''' </summary>
     Dim thread_position(10) As Point
 
-    Private Sub Get_Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Friend Sub Get_Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The scroll size is set on the first Load only, as later loads would shrink it again.
         ' Example: with CurrentAutoScaleDimensions.Height 96, the height shrinks by 0.25 * 96 + 18
         ' = 42 pixels.
@@ -177,8 +177,8 @@ Public Class Get_Output_Options
                         End If
 
                         ' Remembered so Check_enable_copier knows whether it may enable this box
-                        ' again.
-                        Me.we_can_enable_Check_for_KB5014025 = Check_for_KB5014025.Enabled
+                        ' again; checking it above may already have disabled it.
+                        Me.we_can_enable_Check_for_KB5014025 = KB2919355_is_Installed
                     End If
                 End If
 
@@ -303,11 +303,6 @@ Public Class Get_Output_Options
         Static Create_copier_old_Enabled As Boolean
         Static Do_not_copy_pending_updates_checked As Boolean
 
-        ' Counts are refreshed first unless this handler was raised from inside Check_Repository.
-        If Not Iam_in_Check_Repository Then
-            Check_Repository()
-        End If
-
         ' Exclusive KB5014025 run: no remover, with copier and updater forced on and every pending
         ' update allowed to be copied.
         If Check_for_KB5014025.Checked Then
@@ -351,6 +346,11 @@ Public Class Get_Output_Options
 
             do_not_copy_pending_updates.Checked = Do_not_copy_pending_updates_checked
         End If
+        ' Counts are refreshed after the states are saved, unless this handler was raised from
+        ' inside Check_Repository: the refresh can uncheck the box, and that restores them.
+        If Not Iam_in_Check_Repository Then
+            Check_Repository()
+        End If
         ' recheck everything
         Updates_to_Add_x()
     End Sub
@@ -380,8 +380,9 @@ Public Class Get_Output_Options
             MaxNumberofUpdates.Visible = True
             limit_text.Visible = True
         Else
+            ' Saved only while the box is enabled, so a forced-off state is not stored as the choice.
+            If Limit_to_75.Enabled Then Old_Limit_to_75_Checked = Limit_to_75.Checked
             Limit_to_75.Enabled = False
-            Old_Limit_to_75_Checked = Limit_to_75.Checked
             Limit_to_75.Checked = False
             Limit_to_75.Visible = False
             MaxNumberofUpdates.Visible = False

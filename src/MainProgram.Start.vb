@@ -41,6 +41,7 @@ Partial Module MainProgram
             End
         End If
         Run_Check(getfile.FileName.Text)
+        Run_Output()
     End Sub
 
     ''' <summary>
