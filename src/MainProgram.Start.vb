@@ -40,7 +40,9 @@ Partial Module MainProgram
             Error_mess.ShowDialog()
             End
         End If
+        Run_Check(getfile.FileName.Text)
         build_download_links()
+        Run_Output()
     End Sub
 
     ''' <summary>
