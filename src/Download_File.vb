@@ -102,12 +102,14 @@ Public Class Download_File
         ProgBar.Maximum = 1000
         FileSize = iFileSize
         DownloadStartTime = Now()
+        ShownAt = DownloadStartTime
     End Sub
 
     Private Sub _Downloader_AmountDownloadedChanged(iNewProgress As Long)
         Dim Elapsed As TimeSpan = Now() - DownloadStartTime
-        ' Shown five times a second: every 512 bytes slowed the download and, under Mono, raced
-        ' the other threads' drawing.
+        ' Shown five times a second, the first 200 ms after the start (a rate from the first block
+        ' alone is far too high): every 512 bytes slowed the download and, under Mono, raced the
+        ' other threads' drawing.
         If (Now() - ShownAt).TotalMilliseconds < 200 And iNewProgress < FileSize Then Exit Sub
         ShownAt = Now()
         Dim Rate As Long = 0

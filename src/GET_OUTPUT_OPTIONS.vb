@@ -1261,6 +1261,8 @@ Public Class Get_Output_Options
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' timer if there are running 'DownloadFile' threads
+        ' Mono's ShowDialog of a failed download disables this form too; Cancel must stay usable.
+        Me.Enabled = True
 
         Dim threads_are_running As Integer = 0
 
