@@ -851,6 +851,9 @@ Public Class Get_Output_Options
             Me.CANCEL_Button.Enabled = NewState
 
             Action_Text.Text = "Downloading ..."
+            Action_Text.Visible = True
+            ProgressBar1.Visible = True
+            Outputfilename.Visible = True
             ' The bar counts up to the number of missing files found by the last Check_Repository.
             ProgressBar1.Maximum = Number_of_Files_missing_in_Repo
             ProgressBar1.Minimum = 0
@@ -1190,6 +1193,8 @@ Public Class Get_Output_Options
             ' "cancelled", "failed" and "search" block on a modal dialog and then read the state
             ' again. Only "complete", "aborted" or an unknown text end the loop.
             Do While True
+                ' Another thread's dialog may have disabled it (Mono), and ShowDialog refuses that.
+                myDownloadfrm.Enabled = True
                 state_of_file_download = myDownloadfrm.Diftime.Text
                 Select Case state_of_file_download
 
