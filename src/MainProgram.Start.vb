@@ -8,6 +8,8 @@ Partial Module MainProgram
         Application.EnableVisualStyles()
 
         Dim start As New ProgramStart
+        start.Label1.Text = "This program compares the DISM package listing of a Windows 8.1 or Server 2012 R2 system or image with its reference, and writes scripts that add and remove packages with DISM. " &
+            "Read the scripts before you run them as administrator, and make a backup of the system or image first."
         start.ShowDialog()
         If Not JaClicked Then End
 
