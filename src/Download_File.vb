@@ -61,20 +61,26 @@ Public Class Download_File
         End If
     End Sub
     Private Sub cmdDownload_Click(sender As Object, e As EventArgs) Handles cmdDownload.Click
-        PictureBox1.Image = My.Resources.BRITENIX_104x115_fest
-        Me.DialogResult = DialogResult.OK
-        ErrorMSG.Text = String.Empty
+        ' Mono: this window's text and drawing change only under the drawing lock that every thread
+        ' takes (see Get_Output_Options.Download_File_thread); so do the handlers below.
+        SyncLock Download_Rates_of_Threads
+            PictureBox1.Image = My.Resources.BRITENIX_104x115_fest
+            Me.DialogResult = DialogResult.OK
+            ErrorMSG.Text = String.Empty
+        End SyncLock
         cmdDownload_Direct()
     End Sub
     Sub cmdDownload_Direct()
         Try
             If My.Computer.FileSystem.DirectoryExists(Download_Dir.Text) And URL1.Text <> "" Then
-                Cancel_Button.Text = "Cancel"  'just to reset the button incase coming from a failed download
-                cmdDownload.Enabled = False 'turn off the download button incase coming from a failed download
-                Browse_Download_Dir.Enabled = False
-                Download_Dir.Enabled = False
+                SyncLock Download_Rates_of_Threads ' Mono (see cmdDownload_Click)
+                    Cancel_Button.Text = "Cancel"  'just to reset the button incase coming from a failed download
+                    cmdDownload.Enabled = False 'turn off the download button incase coming from a failed download
+                    Browse_Download_Dir.Enabled = False
+                    Download_Dir.Enabled = False
 
-                If Thread_number > 0 Then Thread.Text = CStr(Thread_number)
+                    If Thread_number > 0 Then Thread.Text = CStr(Thread_number)
+                End SyncLock
 
                 ' Assigning the WithEvents field moves the Handles-clause handlers to the new
                 ' instance. AmountDownloadedChanged is attached separately.
@@ -97,9 +103,11 @@ Public Class Download_File
     End Sub
 
     Private Sub _Downloader_FileDownloadSizeObtained(iFileSize As Long, URL_num As Integer) Handles _Downloader.FileDownloadSizeObtained
-        ProgBar.Value = 0
-        ' A scale of 0 to 1000 gives tenths of a percent, e.g. 250 is 25.0%.
-        ProgBar.Maximum = 1000
+        SyncLock Download_Rates_of_Threads ' Mono (see cmdDownload_Click)
+            ProgBar.Value = 0
+            ' A scale of 0 to 1000 gives tenths of a percent, e.g. 250 is 25.0%.
+            ProgBar.Maximum = 1000
+        End SyncLock
         FileSize = iFileSize
         DownloadStartTime = Now()
         ShownAt = DownloadStartTime
@@ -113,57 +121,64 @@ Public Class Download_File
         If (Now() - ShownAt).TotalMilliseconds < 200 And iNewProgress < FileSize Then Exit Sub
         ShownAt = Now()
         Dim Rate As Long = 0
-        If FileSize > 0 Then ProgBar.Value = CInt(Math.Min(ProgBar.Maximum, iNewProgress * ProgBar.Maximum \ FileSize))
-        If Elapsed.TotalSeconds > 0 Then Rate = CLng(iNewProgress * 8 / Elapsed.TotalSeconds)
-        Download_Rates_of_Threads(Thread_number) = Rate
-        If Rate > 0 Then Download_Ticks_Remaining(Thread_number) = TimeSpan.FromSeconds((FileSize - iNewProgress) * 8 / Rate)
-        lblProgress.Text = FormatFileSize(iNewProgress, False) & " of " & FormatFileSize(FileSize, False)
-        Ratexxx.Text = FormatFileSize(Rate, True) & "it/sec"
-        If Cancel_Button.Text <> "Close" Then Diftime.Text = Download_Ticks_Remaining(Thread_number).ToString("hh\:mm\:ss")
-        ' Under Mono the download threads' windows must not draw their text at the same time.
+        ' Under Mono the download threads' windows must not measure and draw their text at the same
+        ' time.
         SyncLock Download_Rates_of_Threads
+            If FileSize > 0 Then ProgBar.Value = CInt(Math.Min(ProgBar.Maximum, iNewProgress * ProgBar.Maximum \ FileSize))
+            If Elapsed.TotalSeconds > 0 Then Rate = CLng(iNewProgress * 8 / Elapsed.TotalSeconds)
+            Download_Rates_of_Threads(Thread_number) = Rate
+            If Rate > 0 Then Download_Ticks_Remaining(Thread_number) = TimeSpan.FromSeconds((FileSize - iNewProgress) * 8 / Rate)
+            lblProgress.Text = FormatFileSize(iNewProgress, False) & " of " & FormatFileSize(FileSize, False)
+            Ratexxx.Text = FormatFileSize(Rate, True) & "it/sec"
+            If Cancel_Button.Text <> "Close" Then Diftime.Text = Download_Ticks_Remaining(Thread_number).ToString("hh\:mm\:ss")
             Application.DoEvents()
         End SyncLock
     End Sub
 
     Private Sub _Downloader_FileDownloadCompletes() Handles _Downloader.FileDownloadCompletes
-        Dim ZERO_ticks As TimeSpan = New TimeSpan(0)
-        ProgBar.Value = ProgBar.Maximum
-        Me.Text = "100% download complete"
-        Diftime.Text = "complete"
-        Cancel_Button.Text = "Close"
-        Download_Rates_of_Threads(Thread_number) = 0
-        Download_Ticks_Remaining(Thread_number) = ZERO_ticks
+        SyncLock Download_Rates_of_Threads ' Mono (see cmdDownload_Click)
+            Dim ZERO_ticks As TimeSpan = New TimeSpan(0)
+            ProgBar.Value = ProgBar.Maximum
+            Me.Text = "100% download complete"
+            Diftime.Text = "complete"
+            Cancel_Button.Text = "Close"
+            Download_Rates_of_Threads(Thread_number) = 0
+            Download_Ticks_Remaining(Thread_number) = ZERO_ticks
+        End SyncLock
     End Sub
     Private Sub _Downloader_FileDownloadFailed(ex As System.Exception, errorMessage As String) Handles _Downloader.FileDownloadFailed
-        If Not IsNothing(ex) Then
-            errorMessage = ex.Message
-        End If
-        ErrorMSG.Text = "Download error: " & vbCrLf & errorMessage & vbCrLf
-        ' A "no download link" error cannot succeed on retry, so Restart stays disabled.
-        If Not errorMessage.Contains("no download link") Then
-            cmdDownload.Enabled = True
-            ErrorMSG.Text &= "Try again"
-        Else
-            cmdDownload.Enabled = False
-        End If
-        Me.Text = "Failed Download"
-        cmdDownload.Text = "Restart"
-        Cancel_Button.Text = "Close"
-        Diftime.Text = "failed"
-        PictureBox1.Image = My.Resources.BRITENIX_104x115_ani
-        Download_Rates_of_Threads(Thread_number) = 0
-        Search_Link.Enabled = True
-        Search_Link.Visible = True
+        SyncLock Download_Rates_of_Threads ' Mono (see cmdDownload_Click)
+            If Not IsNothing(ex) Then
+                errorMessage = ex.Message
+            End If
+            ErrorMSG.Text = "Download error: " & vbCrLf & errorMessage & vbCrLf
+            ' A "no download link" error cannot succeed on retry, so Restart stays disabled.
+            If Not errorMessage.Contains("no download link") Then
+                cmdDownload.Enabled = True
+                ErrorMSG.Text &= "Try again"
+            Else
+                cmdDownload.Enabled = False
+            End If
+            Me.Text = "Failed Download"
+            cmdDownload.Text = "Restart"
+            Cancel_Button.Text = "Close"
+            Diftime.Text = "failed"
+            PictureBox1.Image = My.Resources.BRITENIX_104x115_ani
+            Download_Rates_of_Threads(Thread_number) = 0
+            Search_Link.Enabled = True
+            Search_Link.Visible = True
+        End SyncLock
     End Sub
     Private Sub _Downloader_ALLFileDownloadsCanceld() Handles _Downloader.ALLFileDownloadsCancelled
-        ErrorMSG.Text = "All downloads aborted "
-        Me.Text = "Aborted Download"
-        cmdDownload.Enabled = False
-        cmdDownload.Text = "Cancel"
-        Cancel_Button.Text = "Close"
-        Diftime.Text = "aborted"
-        Download_Rates_of_Threads(Thread_number) = 0
+        SyncLock Download_Rates_of_Threads ' Mono (see cmdDownload_Click)
+            ErrorMSG.Text = "All downloads aborted "
+            Me.Text = "Aborted Download"
+            cmdDownload.Enabled = False
+            cmdDownload.Text = "Cancel"
+            Cancel_Button.Text = "Close"
+            Diftime.Text = "aborted"
+            Download_Rates_of_Threads(Thread_number) = 0
+        End SyncLock
     End Sub
 
     Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
@@ -189,6 +204,9 @@ Public Class Download_File
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         SyncLock Download_Rates_of_Threads
             Application.DoEvents()
+            ' Mono: a waiting dialog holds the lock (see Get_Output_Options.Download_File_thread)
+            ' and lends it to the other threads most of the time.
+            If Me.Modal Then Monitor.Wait(Download_Rates_of_Threads, 450)
         End SyncLock
         ' Mono's ShowDialog disables every open form, this one too when it was shown before.
         If Me.Modal Then Me.Enabled = True

@@ -953,6 +953,11 @@ Public Class Get_Output_Options
                 If downloadthread(id).IsAlive Then
                     Do While downloadthread(id).IsAlive
                         Application.DoEvents()
+                        ' Mono: the worker needs the drawing lock that this pump holds (see
+                        ' Wait_for_getout) to end; Wait lends it for a moment.
+                        SyncLock Download_Rates_of_Threads
+                            Monitor.Wait(Download_Rates_of_Threads, 10)
+                        End SyncLock
                     Loop
                 End If
             End If
@@ -1084,7 +1089,9 @@ Public Class Get_Output_Options
                             End If
                         End If
 
-                        Application.DoEvents()
+                        SyncLock Download_Rates_of_Threads ' Mono (see Download_File_thread)
+                            Application.DoEvents()
+                        End SyncLock
                     End If
                 End With
 
@@ -1124,138 +1131,147 @@ Public Class Get_Output_Options
 
             Dim check_details As Boolean = False
 
-            myDownloadfrm.Visible = False
+            ' Mono: the window is set up, drawn and waited for under the lock that the main thread's
+            ' pump takes too (Wait_for_getout); only the download itself runs outside it.
+            SyncLock Download_Rates_of_Threads
+                myDownloadfrm.Visible = False
 
-            myDownloadfrm.StartPosition = FormStartPosition.Manual
-            myDownloadfrm.Thread_number = my_thread_number  ' actually of no interest
-            ' find Thread position
-            ' Define the number of windows shown
-            ' how many windows can I place on the screen
-            ' define position of border
-            ' Location+size > primary screen ==> next line
-            ' first window horizontal position: right border - width-window - frame
-            ' line heigt >form_height =  top position 
-            If thread_position(my_thread_number).IsEmpty Then
-                Dim pos As Point
-                ' Cascades the windows per slot: x = screen width minus form width minus 20 times
-                ' the slot, y = 30 times the slot. Example: width 1920, form 400, slot 3 gives x
-                ' 1460, y 90; positions are clamped to the screen.
-                If Screen.PrimaryScreen.Bounds.Width - myDownloadfrm.Size.Width - 20 * my_thread_number < 0 Then
-                    pos.X = 0
-                Else
-                    pos.X = Math.Max(0, Screen.PrimaryScreen.Bounds.Width - myDownloadfrm.Size.Width - 20 * my_thread_number)
+                myDownloadfrm.StartPosition = FormStartPosition.Manual
+                myDownloadfrm.Thread_number = my_thread_number  ' actually of no interest
+                ' find Thread position
+                ' Define the number of windows shown
+                ' how many windows can I place on the screen
+                ' define position of border
+                ' Location+size > primary screen ==> next line
+                ' first window horizontal position: right border - width-window - frame
+                ' line heigt >form_height =  top position 
+                If thread_position(my_thread_number).IsEmpty Then
+                    Dim pos As Point
+                    ' Cascades the windows per slot: x = screen width minus form width minus 20 times
+                    ' the slot, y = 30 times the slot. Example: width 1920, form 400, slot 3 gives x
+                    ' 1460, y 90; positions are clamped to the screen.
+                    If Screen.PrimaryScreen.Bounds.Width - myDownloadfrm.Size.Width - 20 * my_thread_number < 0 Then
+                        pos.X = 0
+                    Else
+                        pos.X = Math.Max(0, Screen.PrimaryScreen.Bounds.Width - myDownloadfrm.Size.Width - 20 * my_thread_number)
+                    End If
+                    If my_thread_number * 30 + myDownloadfrm.Size.Height > Screen.PrimaryScreen.Bounds.Height Then
+                        pos.Y = 0
+                    Else
+                        pos.Y = Math.Min(Screen.PrimaryScreen.Bounds.Height - myDownloadfrm.Size.Height, my_thread_number * 30)
+                    End If
+
+                    thread_position(my_thread_number) = pos
                 End If
-                If my_thread_number * 30 + myDownloadfrm.Size.Height > Screen.PrimaryScreen.Bounds.Height Then
-                    pos.Y = 0
-                Else
-                    pos.Y = Math.Min(Screen.PrimaryScreen.Bounds.Height - myDownloadfrm.Size.Height, my_thread_number * 30)
+
+                myDownloadfrm.Text = URL_and_filepath.FileName & " - download"
+                myDownloadfrm.Location = thread_position(my_thread_number)
+
+                myDownloadfrm.URL1.Text = URL_and_filepath.URL1
+                myDownloadfrm.URL2.Text = URL_and_filepath.URL2
+                myDownloadfrm.URL3 = URL_and_filepath.URL3
+                myDownloadfrm.URL_show.Text = URL_and_filepath.Name_to_show
+                If my_thread_number = 0 Then
+                    myDownloadfrm.ToolTip1.SetToolTip(myDownloadfrm, myDownloadfrm.URL_show.Text)
                 End If
+                myDownloadfrm.Download_Dir.Text = URL_and_filepath.FilePath
+                myDownloadfrm.KBnumber.Text = URL_and_filepath.InfoText
+                ' start download in form
+                myDownloadfrm.Timer1.Interval = 500
+                myDownloadfrm.Timer1.Start()
 
-                thread_position(my_thread_number) = pos
-            End If
-
-            myDownloadfrm.Text = URL_and_filepath.FileName & " - download"
-            myDownloadfrm.Location = thread_position(my_thread_number)
-
-            myDownloadfrm.URL1.Text = URL_and_filepath.URL1
-            myDownloadfrm.URL2.Text = URL_and_filepath.URL2
-            myDownloadfrm.URL3 = URL_and_filepath.URL3
-            myDownloadfrm.URL_show.Text = URL_and_filepath.Name_to_show
-            If my_thread_number = 0 Then
-                myDownloadfrm.ToolTip1.SetToolTip(myDownloadfrm, myDownloadfrm.URL_show.Text)
-            End If
-            myDownloadfrm.Download_Dir.Text = URL_and_filepath.FilePath
-            myDownloadfrm.KBnumber.Text = URL_and_filepath.InfoText
-            ' start download in form
-            myDownloadfrm.Timer1.Interval = 500
-            myDownloadfrm.Timer1.Start()
-
-            ' Read once per file, so toggling the details box affects only the next file in each
-            ' thread.
-            SyncLock (show_download_details)
-                check_details = (show_download_details = "TRUE")
+                ' Read once per file, so toggling the details box affects only the next file in each
+                ' thread.
+                SyncLock (show_download_details)
+                    check_details = (show_download_details = "TRUE")
+                End SyncLock
             End SyncLock
 
             If check_details Then
-
-                myDownloadfrm.Visible = True
-                myDownloadfrm.Location = thread_position(my_thread_number)
+                SyncLock Download_Rates_of_Threads ' Mono (see above)
+                    myDownloadfrm.Visible = True
+                    myDownloadfrm.Location = thread_position(my_thread_number)
+                End SyncLock
                 myDownloadfrm.cmdDownload.PerformClick()
             Else
                 myDownloadfrm.Visible = False
                 myDownloadfrm.cmdDownload_Direct()
             End If
 
-            Application.DoEvents() ' nur wenn es nicht cancelled wurde
+            SyncLock Download_Rates_of_Threads ' Mono (see above)
+                Application.DoEvents() ' nur wenn es nicht cancelled wurde
 
-            Dim state_of_file_download As String
+                Dim state_of_file_download As String
 
-            ' "cancelled", "failed" and "search" block on a modal dialog and then read the state
-            ' again. Only "complete", "aborted" or an unknown text end the loop.
-            Do While True
-                ' Another thread's dialog may have disabled it (Mono), and ShowDialog refuses that.
-                myDownloadfrm.Enabled = True
-                state_of_file_download = myDownloadfrm.Diftime.Text
-                Select Case state_of_file_download
+                ' "cancelled", "failed" and "search" block on a modal dialog and then read the state
+                ' again. Only "complete", "aborted" or an unknown text end the loop.
+                Do While True
+                    ' Another thread's dialog may have disabled it (Mono), and ShowDialog refuses that.
+                    myDownloadfrm.Enabled = True
+                    state_of_file_download = myDownloadfrm.Diftime.Text
+                    Select Case state_of_file_download
 
-                    Case "complete"
-                        Download_File_thread = True
-                        If URL_and_filepath.wait_for_close_pressed Then
+                        Case "complete"
+                            Download_File_thread = True
+                            If URL_and_filepath.wait_for_close_pressed Then
+                                myDownloadfrm.Visible = False
+                                myDownloadfrm.Timer1.Interval = 500
+                                myDownloadfrm.Timer1.Start()
+                                myDownloadfrm.TopMost = True
+                                myDownloadfrm.ShowDialog()
+                                myDownloadfrm.TopMost = False
+                                Exit Do
+                            Else
+                                Exit Do
+                            End If
+
+                        Case "cancelled"
+                            myDownloadfrm.Visible = False
+                            myDownloadfrm.Timer1.Interval = 500
+                            myDownloadfrm.Timer1.Start()
+                            myDownloadfrm.ShowDialog()
+
+                        Case "failed"
+                            myDownloadfrm.StartPosition = FormStartPosition.CenterScreen
                             myDownloadfrm.Visible = False
                             myDownloadfrm.Timer1.Interval = 500
                             myDownloadfrm.Timer1.Start()
                             myDownloadfrm.TopMost = True
                             myDownloadfrm.ShowDialog()
                             myDownloadfrm.TopMost = False
+
+                        Case "aborted"
+                            myDownloadfrm.Visible = False
                             Exit Do
-                        Else
+                        Case "search"
+                            ' incomplete search
+                            System.Diagnostics.Process.Start("http://tool-site.example/searchapi1.php?pattern=" & Uri.EscapeDataString(myDownloadfrm.KBnumber.Text))
+                            myDownloadfrm.Visible = False
+
+                            myDownloadfrm.Timer1.Interval = 500
+                            myDownloadfrm.Timer1.Start()
+                            myDownloadfrm.TopMost = True
+                            myDownloadfrm.ShowDialog()
+                        Case Else
                             Exit Do
-                        End If
+                    End Select
 
-                    Case "cancelled"
-                        myDownloadfrm.Visible = False
-                        myDownloadfrm.Timer1.Interval = 500
-                        myDownloadfrm.Timer1.Start()
-                        myDownloadfrm.ShowDialog()
-
-                    Case "failed"
-                        myDownloadfrm.StartPosition = FormStartPosition.CenterScreen
-                        myDownloadfrm.Visible = False
-                        myDownloadfrm.Timer1.Interval = 500
-                        myDownloadfrm.Timer1.Start()
-                        myDownloadfrm.TopMost = True
-                        myDownloadfrm.ShowDialog()
-                        myDownloadfrm.TopMost = False
-
-                    Case "aborted"
-                        myDownloadfrm.Visible = False
-                        Exit Do
-                    Case "search"
-                        ' incomplete search
-                        System.Diagnostics.Process.Start("http://tool-site.example/searchapi1.php?pattern=" & Uri.EscapeDataString(myDownloadfrm.KBnumber.Text))
-                        myDownloadfrm.Visible = False
-
-                        myDownloadfrm.Timer1.Interval = 500
-                        myDownloadfrm.Timer1.Start()
-                        myDownloadfrm.TopMost = True
-                        myDownloadfrm.ShowDialog()
-                    Case Else
-                        Exit Do
-                End Select
-
-            Loop
+                Loop
+            End SyncLock
         Catch ex As ThreadAbortException
         Catch ex As Exception
             MessageBox.Show("Error: Download_File_thread" & vbCrLf & ex.Message & vbCrLf)
         Finally
-            ' If something went wrong: frmDownload is left open
-            ' Modeless windows don't look nice here
-            ' therefore
-            ' Problems: if you cancel a download and the download started in auto mode ==> window is not visible
-            thread_position(my_thread_number) = myDownloadfrm.Location
-            ' Mono ignores Close on a form that another thread's dialog has disabled.
-            myDownloadfrm.Enabled = True
-            myDownloadfrm.Close()
+            SyncLock Download_Rates_of_Threads ' Mono (see above)
+                ' If something went wrong: frmDownload is left open
+                ' Modeless windows don't look nice here
+                ' therefore
+                ' Problems: if you cancel a download and the download started in auto mode ==> window is not visible
+                thread_position(my_thread_number) = myDownloadfrm.Location
+                ' Mono ignores Close on a form that another thread's dialog has disabled.
+                myDownloadfrm.Enabled = True
+                myDownloadfrm.Close()
+            End SyncLock
         End Try
 
     End Function

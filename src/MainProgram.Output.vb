@@ -37,7 +37,11 @@ Partial Module MainProgram
     Private Sub Wait_for_getout()
         getout.DialogResult = DialogResult.None
         Do While getout.Visible And getout.DialogResult <> DialogResult.OK
-            Application.DoEvents()
+            ' Mono: Windows Forms and its drawing serve one thread at a time; the download threads
+            ' take the same lock (see Get_Output_Options.Download_File_thread).
+            SyncLock Download_Rates_of_Threads
+                Application.DoEvents()
+            End SyncLock
             System.Threading.Thread.Sleep(10)
         Loop
     End Sub
