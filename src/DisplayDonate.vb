@@ -7,6 +7,12 @@ Public Class DisplayDonate
         timer1.Stop()
         Me.Close()
     End Sub
+    Private Sub DisplayDonate_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        timer1.Stop()
+    End Sub
+    Private Sub DisplayDonate_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        timer1.Dispose()
+    End Sub
     Private Sub DisplayInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AddHandler timer1.Tick, AddressOf timer1_timer
         timer1.Interval = 500
