@@ -8,6 +8,13 @@ Public Class DisplayError
         timer1.Stop()
         Me.Close()
     End Sub
+    Private Sub DisplayError_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        timer1.Enabled = False
+        timer1.Stop()
+    End Sub
+    Private Sub DisplayError_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        timer1.Dispose()
+    End Sub
     Private Sub Linklabel_click(sender As Object, e As EventArgs) Handles LinkLabel1.Click
         Process.Start("http://www.product-site.example/download")
     End Sub
