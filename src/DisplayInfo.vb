@@ -48,6 +48,11 @@ Public Class DisplayInfo
         JaClicked = False
     End Sub
 
+    Private Sub DisplayInfo_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        timer1.Enabled = False
+        timer1.Stop()
+    End Sub
+
     Private Sub timer1_timer()
 
         If Testlauf.Visible = True Then
