@@ -9,5 +9,6 @@ Module Donate_Info
         dblInfoText += vbCrLf & "Donations are always appreciated! " & vbCrLf
         frmError.Label1.Text = dblInfoText
         frmError.ShowDialog()
+        frmError.Dispose()
     End Sub
 End Module
