@@ -589,7 +589,7 @@ Partial Module DownloadLinks
                     If Pack.filename.Contains(".msu") Then
                         filename = Set_Revision(Pack.filename, ".msu", "-r3.msu")
                     Else
-                        filename = Set_Revision(Pack.filename, ".cab", "-r2.msu")
+                        filename = Set_Revision(Pack.filename, ".cab", "-r3.cab")
                     End If
                 Else
 
