@@ -34,7 +34,7 @@ Partial Module DownloadLinks
             If ShortVersion = "" Then
                 ShortVersion = Pack.Version.Build
             Else
-                ShortVersion = ShortVersion + " v" + Pack.Version.Build
+                ShortVersion = ShortVersion & " v" & Pack.Version.Build
             End If
 
         End If
