@@ -950,7 +950,7 @@ Partial Module DownloadLinks
         Direct_Link(AnzDirectLinks).Nr = 4041693
         Direct_Link(AnzDirectLinks).x64 = "http://download.windowsupdate.com/c/msdownload/update/software/secu/2017/10/windows8.1-kb4041693-x64_31e473824b705bf05f3befc423d39fa0c6d0fb49.msu"
         Direct_Link(AnzDirectLinks).x86 = "http://download.windowsupdate.com/d/msdownload/update/software/secu/2017/10/windows8.1-kb4041693-x86_41b49d3c5999a26342760bf797bd04281bd13f2d.msu"
-        Direct_Link(AnzDirectLinks).arm = "http://download.windowsupdate.com/d/msdownload/update/software/updt/2017/09/windows8.1-kb4043763-arm_7ef939afce0a7b5de2a9961b6b7423fba0d9e57f.msu"
+        Direct_Link(AnzDirectLinks).arm = ""
 
         ' 2017-10
         AnzDirectLinks = AnzDirectLinks + 1
