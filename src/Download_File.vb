@@ -94,6 +94,9 @@ Public Class Download_File
         Catch ex As Exception
             MessageBox.Show("Error: cmdDownload_Direct" & vbCrLf & ex.Message & vbCrLf & vbCrLf & "Download of <" & URL1.Text & ">failed!")
             cmdDownload.Enabled = True
+            Browse_Download_Dir.Enabled = True
+            Download_Dir.Enabled = True
+            Cancel_Button.Text = "Close"
         Finally
             ' This runs whether the start succeeded or threw.
             Download_Rates_of_Threads(Thread_number) = 0
