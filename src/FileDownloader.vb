@@ -131,6 +131,7 @@ Public Class FileDownloader
 
 
         DownloadFileWithProgress = False
+        myDownload_cancelled = False
         Download_Rates_of_Threads(Thread_number) = 0
         Dim urlnum As Integer = 1
 
@@ -169,6 +170,7 @@ Public Class FileDownloader
                     If (Not TryFirstLink) And (Not URL2.Contains("OLD for BAD")) And (Not URL3 = "") Then
                         URL1 = URL3
                         urlnum = 3
+                        TryFirstLink = True
                     Else
                         If Not URL2 = "" Then
                             If URL2.StartsWith("no download link") Then
@@ -269,7 +271,7 @@ Public Class FileDownloader
 
                 Fi = My.Computer.FileSystem.GetFileInfo(myTempFilename)
                 FFileSize = Fi.Length
-                If Not FFileSize = myCurrentFileSize Then
+                If myCurrentFileSize >= 0 AndAlso Not FFileSize = myCurrentFileSize Then
                     ' No.... file didn't download correctly
                     If IO.File.Exists(myTempFilename) Then
                         ' delete the corrupted file
@@ -346,9 +348,9 @@ Public Class FileDownloader
                 oFile.Close()
                 oFile = Nothing
             End If
-            If System.IO.File.Exists(myCurrentFilenameFullPath) Then
+            If System.IO.File.Exists(myTempFilename) Then
                 ' delete the corrupted file
-                IO.File.Delete(myCurrentFilenameFullPath)
+                IO.File.Delete(myTempFilename)
             End If
             RaiseEvent FileDownloadFailed(weberror, "")
             DownloadFileWithProgress = False
@@ -357,13 +359,19 @@ Public Class FileDownloader
                 oFile.Close()
                 oFile = Nothing
             End If
-            If System.IO.File.Exists(myCurrentFilenameFullPath) Then
+            If System.IO.File.Exists(myTempFilename) Then
                 ' delete the corrupted file
-                IO.File.Delete(myCurrentFilenameFullPath)
+                IO.File.Delete(myTempFilename)
             End If
             RaiseEvent FileDownloadFailed(ex, "")
             DownloadFileWithProgress = False
         Finally
+            If Not oResponseStream Is Nothing Then
+                oResponseStream.Close()
+            End If
+            If Not oResponse Is Nothing Then
+                oResponse.Close()
+            End If
             If Not myTempFolder = String.Empty Then
                 If My.Computer.FileSystem.DirectoryExists(myTempFolder) Then
                     My.Computer.FileSystem.DeleteDirectory(myTempFolder, FileIO.DeleteDirectoryOption.DeleteAllContents)
