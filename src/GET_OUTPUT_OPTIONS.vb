@@ -114,7 +114,7 @@ Public Class Get_Output_Options
                     OpenFile.Checked = False
                     Create_Outputfile_Excel.Enabled = True
                     Create_Outputfile_Excel.Checked = False
-                    Create_Outputfile_Notepad.Checked = False
+                    Create_Outputfile_Notepad.Checked = True
                     Me.Program_to_Open_with_Icon.Image = My.Resources.Notepad
                 Else
                     OpenFile.Checked = True
