@@ -947,7 +947,7 @@ Public Class Get_Check_Options1
             WinMan_change_possible = True
         End If
 
-        If MainProgram.Foundation_is_arm = True Or MainProgram.Foundation_is_Server = True Or MainProgram.Foundation_is_PE Then
+        If MainProgram.Foundation_is_arm = True Or MainProgram.Foundation_is_Server = True Or MainProgram.Foundation_is_PE Or MainProgram.Foundation_is_Embedded = True Then
             WinHelp_change_possible = False
             NTBackup_change_possible = False
         Else
@@ -959,13 +959,11 @@ Public Class Get_Check_Options1
         Else
             EssConnector_change_possible = True
         End If
-        If MainProgram.Foundation_is_arm = True Or MainProgram.Foundation_is_PE = True Or MainProgram.Foundation_is_Server = True Then
-            GetWindowsX_change_possible = False
-        Else
-            GetWindowsX_change_possible = True
-        End If
+        ' Get Windows X is expired and stays unchecked (Set_Standard_Values_Other_Additions), so the
+        ' other additions box never forces it.
+        GetWindowsX_change_possible = False
 
-        If MainProgram.FoundationTypeInp = 1 Or MainProgram.FoundationTypeInp = 2 Or MainProgram.Foundation_is_arm = True Then
+        If MainProgram.FoundationTypeInp = 1 Or MainProgram.FoundationTypeInp = 2 Or MainProgram.FoundationTypeInp = 3 Then
             CameraCodec_change_possible = True
         Else
             CameraCodec_change_possible = False
