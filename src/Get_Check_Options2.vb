@@ -57,7 +57,7 @@ Public Class Get_Check_Options2
             Check_SatisfyWU.Checked = Old_Check_GDR_LDR_Checked
         Else
             Check_SatisfyWU.Enabled = False
-            Old_Check_GDR_LDR_Checked = Check_SatisfyWU.Checked
+            If CheckBox_BF.Checked Then Old_Check_GDR_LDR_Checked = Check_SatisfyWU.Checked
             Check_SatisfyWU.Checked = False
         End If
 
@@ -310,7 +310,7 @@ Public Class Get_Check_Options2
             Check_SatisfyWU.Checked = Old_Check_GDR_LDR_Checked
         Else
             Check_SatisfyWU.Enabled = False
-            Old_Check_GDR_LDR_Checked = Check_SatisfyWU.Checked
+            If CheckBox_superseded.Checked Then Old_Check_GDR_LDR_Checked = Check_SatisfyWU.Checked
             Check_SatisfyWU.Checked = False
         End If
     End Sub
