@@ -21,7 +21,7 @@ Partial Module MainProgram
         For i = 1 To PackSpezi.Length - 1
             PackSpezi(i) = Pack0
             PackSpezi(i).Is_added_from_Ref = True
-            PackSpezi(i).HexCode = Convert.ToInt64("31bf3856ad364e35", W81PE_x86_WINRE)
+            PackSpezi(i).HexCode = Convert.ToInt64("31bf3856ad364e35", 16)
             ' The status fields start empty whatever Pack0 holds.
             PackSpezi(i).InstallTime = ""
             PackSpezi(i).State = ""
@@ -159,7 +159,7 @@ Partial Module MainProgram
             .Name = "MediaFeaturePack-OOB-Package-TopLevel"
             .Language = ""
             .ReleaseType = "Update"
-            .filename = "Windows6.1-KB" & .KB & "-" & .Plattform & ".msu"
+            .filename = "Windows8.1-KB" & .KB & "-" & .Plattform & ".msu"
             .allways_add = False
         End With
 
