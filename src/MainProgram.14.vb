@@ -230,7 +230,6 @@ Partial Module MainProgram
                     Case GetWindowsX
                         XX_Found = (.Is_Other_Addition_update _
                              And .Is_Other_Addition_name = XX_text)
-                        XX_String = .Is_BPA_Name
                     Case WinMan
                         XX_Found = (.Is_Other_Addition_update _
                             And .Is_Other_Addition_name = XX_text)
