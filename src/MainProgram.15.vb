@@ -260,8 +260,8 @@ Partial Module MainProgram
     ''' </summary>
     Public Function ShellWithErrorLevelCode(ByVal ProcessPath As String, ByVal Arguments As String) As Integer
         Dim proc As Process
-        ' This stays 0 when starting or waiting throws, so a failed launch returns the same value
-        ' as a program that exited with code 0.
+        ' This is set to -1 when starting or waiting throws, so a failed launch is not mistaken
+        ' for a program that exited with code 0.
         Dim exitCode As Integer = 0
         Try
             proc = New Process()
@@ -277,6 +277,7 @@ Partial Module MainProgram
             exitCode = proc.ExitCode
             proc.Close()
         Catch ex As Exception
+            exitCode = -1
         End Try
         Return exitCode
     End Function
