@@ -293,6 +293,7 @@ Partial Module MainProgram
         If Key IsNot Nothing Then
             Restart = True
             RestartCause = "Reboot pending (Component Based Servicing)"
+            Key.Close()
         End If
 
         Key = Registry.LocalMachine.OpenSubKey(
@@ -304,6 +305,7 @@ Partial Module MainProgram
                 RestartCause = RestartCause & vbLf
             End If
             RestartCause = RestartCause & "Reboot required (Auto Update)"
+            Key.Close()
         End If
 
         Dim sessionManagerKey As String = "HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager"
