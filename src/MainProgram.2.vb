@@ -47,7 +47,7 @@ Partial Module MainProgram
             ' FileIn. The caller must then pass the lines in ainput, and the module-wide installed
             ' flags guarded by the same test are left alone.
             If FileType <> "ReferenceFile " Then
-                FileOpen(1, FileIn, OpenMode.Binary, OpenAccess.ReadWrite, OpenShare.LockWrite)
+                FileOpen(1, FileIn, OpenMode.Binary, OpenAccess.Read, OpenShare.LockWrite)
                 h = 0
                 If Not EOF(1) Then
 
@@ -79,7 +79,7 @@ Partial Module MainProgram
                 ' With any second line other than "Error: 740", the loop stops at once with h = 0.
                 ' With that line, it copies ainput(1) to ainput(7) into ErrorText and the method
                 ' returns reporting them.
-                While h < ainput.Length And h < 7
+                While h < ainput.Length - 1 And h < 7
                     t1 = ainput(h + 1)
                     If t1 <> "Error: 740" And h = 0 Then Exit While
                     h += 1
@@ -92,7 +92,7 @@ Partial Module MainProgram
                     ' The next ten lines are searched for "Error: " in column 1 or 2; column 2
                     ' allows for the leading line feed. Every line longer than one character is
                     ' collected, and each error line restarts the text at "Dism Error".
-                    While h < ainput.Length And h < 10
+                    While h < ainput.Length - 1 And h < 10
                         t1 = ainput(h + 1)
                         If Mid$(t1, 1, Len("Error: ")) = "Error: " Or Mid$(t1, 2, Len("Error: ")) = "Error: " Then
                             HasError = True
@@ -138,7 +138,7 @@ Partial Module MainProgram
             templine = 0
             Dim Txt1 As String
             For h = 1 To 13
-                If templine > ainput.Length Then
+                If templine >= ainput.Length Then
                     ErrorText = "Bad File Format" & vbCrLf & "unexpected end of file in line : " & h
                     Exit Sub
                 End If
@@ -147,7 +147,7 @@ Partial Module MainProgram
                 ' This strips the line feed from the element read on the next pass, not the
                 ' current one. Txt1 is ainput(h - 1) because templine trails h by one, so an
                 ' element has lost its feed by the time it becomes Txt1. ainput(0) never has one.
-                If Left$(ainput(h), 1) = vbLf Then
+                If h < ainput.Length AndAlso Left$(ainput(h), 1) = vbLf Then
                     ainput(h) = Mid$(ainput(h), 2)
                 End If
                 ' This is set before each check so that any return inside the Select reports the
@@ -253,7 +253,7 @@ skip_lang_check:
             End If
             h = 13
             Dim InstallTimeHeader As String
-            Do While templine <= ainput.Length
+            Do While templine < ainput.Length
                 Dim MyPack As Package
                 MyPack = Pack0
                 If h = 13 Then h = h
@@ -262,7 +262,7 @@ skip_lang_check:
                 templine = templine + 1
                 ' Same look-ahead as in the header loop: the row read on the next pass loses its
                 ' leading line feed now, so an empty row reads as "" and ends the loop.
-                If Left$(ainput(templine), 1) = vbLf Then
+                If templine < ainput.Length AndAlso Left$(ainput(templine), 1) = vbLf Then
                     ainput(templine) = Mid$(ainput(templine), 2)
                 End If
                 If Len(Txt1) = 0 Then Exit Do 'EOF
@@ -1262,7 +1262,7 @@ Pack_is_verified:
                                     MyPack.KB = CLng(-CDbl(Mid$(MyPack.Name, InStrRev(MyPack.Name, "_") + Len("_KB"))))
                                 End If
                                 MyPack.StatusInfoOfPack = "A Problem has occurred during the installation of this " & MyPack.ReleaseType & ". " &
-                                    "You must remove " & Mid$(MyPack.Name, InStrRev(MyPack.Name, "_") + Len("_KB")) & " and then try to add it again!"
+                                    "You must remove " & Mid$(MyPack.Name, InStrRev(MyPack.Name, "_", If(LDR_Pack, MyPack.Name.Length - 3, -1)) + Len("_KB")) & " and then try to add it again!"
                             Else
                                 ' Any other unmatched top-level name gets KB -1 unless it already
                                 ' has one. That covers a number taken from a "-TopLevel" name or
@@ -1277,7 +1277,7 @@ Pack_is_verified:
                     End If
                     MyPack.filename = MyPack.filename & "-" & MyPack.Plattform
                     If MyPack.Language <> "" Then
-                        MyPack.filename = MyPack.filename & "-" & MyPack.Language & "-" & ".msu"
+                        MyPack.filename = MyPack.filename & "-" & MyPack.Language & ".msu"
                     Else
                         MyPack.filename = MyPack.filename & ".msu"
                     End If
