@@ -505,7 +505,6 @@ Partial Module MainProgram
         NumberOfNET480_updates += 1
 
         NET480_Updates(NumberOfNET480_updates) = 5011266
-        Array.Sort(NET480_Updates, 1, NumberOfNET480_updates)
         NumberOfNET480_updates += 1
 
         NET480_Updates(NumberOfNET480_updates) = 5012124
@@ -520,6 +519,7 @@ Partial Module MainProgram
         ' There is no increment after this final entry, so the counter ends equal to its index
         ' (69).
         NET480_Updates(NumberOfNET480_updates) = 5013616
+        Array.Sort(NET480_Updates, 1, NumberOfNET480_updates)
 
     End Sub
 
