@@ -396,9 +396,7 @@ Partial Module MainProgram
         ' Filled from index 1, so New_updates may list at most 150 KBs.
         Dim Not_installed(150) As Long
         Dim is_installed As Boolean
-        Dim txt As String
         Dim k1 As Integer
-        txt = New_updates
 
         test_if_all_newest_updates_are_installed = -1
 
@@ -408,7 +406,7 @@ Partial Module MainProgram
         ' For example, "3000850,2919355" gives Not_installed(1) = 3000850 and Not_installed(2) =
         ' 2919355, with j = 2. Val skips leading blanks, so ", " separators parse too.
         Do Until Len(New_updates) <= 0
-            k = InStr(New_updates, ",")   'test if more than one update i.e. a comma exists in txt
+            k = InStr(New_updates, ",")   'test if more than one update i.e. a comma exists in New_updates
             j = j + 1 'counts number of updates 
             If k = 0 Then 'if only one update is left 
                 Not_installed(j) = Val(New_updates)
@@ -440,12 +438,12 @@ Partial Module MainProgram
             End If
         Next k1
 
-        ' For -1 the rebuilt list must equal the input text character for character. The rebuilt
-        ' text joins with ", ", so if every KB is missing, an input like "1,2" gives 0, not -1.
-        Select Case Not_updated
-            Case ""
+        ' -1 is returned when the number of missing KBs equals the number of KBs listed, whatever
+        ' separator the input used.
+        Select Case True
+            Case Not_updated = ""
                 test_if_all_newest_updates_are_installed = 1
-            Case txt
+            Case UBound(Split(Not_updated, ",")) + 1 = j
                 test_if_all_newest_updates_are_installed = -1
             Case Else
                 test_if_all_newest_updates_are_installed = 0
@@ -552,7 +550,7 @@ retry:
 
         Catch ex As Exception
             ' Only error 57 offers Retry or Cancel, and Cancel ends the program through End. Other
-            ' errors get no prompt.
+            ' errors are shown and no script is written.
             If Err.Number = 57 Then
                 reply = MsgBox(Err.Description + ControlChars.NewLine + ControlChars.NewLine, _
                                      MsgBoxStyle.RetryCancel Or MsgBoxStyle.Question)
@@ -563,6 +561,9 @@ retry:
                     End
                 End If
 
+            Else
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                Exit Sub
             End If
 
 
