@@ -102,6 +102,7 @@ Module SatisfyWU_UpdateInfo
     ' The text must be set before ShowDialog, which blocks until the dialog is closed.
     DespInfo.Label1.Text = txt
     DespInfo.ShowDialog()
+    DespInfo.Dispose()
   End Sub
 
 End Module
