@@ -31,6 +31,9 @@ Public Class CheckTests
         getop2.Show()
         Assert.Equal("No Other Additions found", getop1.Other_Addition_TEXT.Text)
         Assert.True(getop1.Check_for_RSAT.Enabled And Not getop1.Check_for_RSAT.Checked)
+        getop1.Check_for_Other_Addition.Checked = True
+        Assert.False(getop1.Check_for_GetWindowsX.Checked)
+        getop1.Check_for_Other_Addition.Checked = False
         Assert.Equal("OK", Status(2693643))
         Apply_Check_Options()
         getop2.Hide()

@@ -46,6 +46,7 @@ Public Class DownloadTests
         Try
             Assert.True(New FileDownloader().DownloadFileWithProgress(OnBritenix, Direct, "", repo, 1, FileName))
             Assert.Equal(100000L, New FileInfo(Path.Combine(repo, FileName)).Length)
+            Assert.True(New FileDownloader().DownloadFileWithProgress(OnBritenix, Direct, OnBritenix & ".gone", repo, 1, FileName))
 
             Dim failure As String = ""
             Dim downloader As New FileDownloader()

@@ -23,6 +23,20 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub Listing_ending_at_its_last_row_parses_and_a_language_row_names_its_file()
+        Dim Lines As List(Of String) = File.ReadAllLines(Path.Combine(DataFolder, "packages_w81_x64.txt")).ToList
+        Lines.RemoveRange(Lines.Count - 2, 2)
+        Lines(Lines.Count - 1) = Lines(Lines.Count - 1).Replace("~amd64~~6.3.1.0     ", "~amd64~de-DE~6.3.1.0")
+        Dim FileIn As String = Path.GetTempFileName
+        Dim ErrorText As String = ""
+        File.WriteAllText(FileIn, String.Join(vbCrLf, Lines))
+        Assert.True(Read_Listing(FileIn, ErrorText), ErrorText)
+        File.Delete(FileIn)
+        Assert.Equal(8, DataLines)
+        Assert.Equal("Windows8.1-KB9999999-x64-de-DE.msu", PackInput(8).filename)
+    End Sub
+
+    <Fact>
     Public Sub Broken_header_gives_the_parser_message()
         Dim ErrorText As String = ""
         Assert.False(Read_Listing(Path.Combine(DataFolder, "packages_bad_header.txt"), ErrorText))

@@ -88,6 +88,7 @@ Public Class OutputTests
         RTM_FILES_FOUND = False
         getout.Testlauf.Text = "Select Output Options"
         getout.Get_Options_Load(getout, EventArgs.Empty)
+        Assert.True(getout.Create_Outputfile_Notepad.Checked And Not getout.Create_Outputfile_Excel.Checked)
         Assert.False(getout.Create_Updater.Enabled)
         getout.Repo_Folder.Text = Path.Combine(Folder, "repo")
         Assert.Equal("No files missing", getout.Repo_Folder_not_found.Text)
