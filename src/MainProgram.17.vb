@@ -38,7 +38,7 @@ Partial Module MainProgram
         i += 1 : Language_codes(i).ShortL = "lbx" : Language_codes(i).LongL = "lb-LU" : Language_codes(i).is_x86 = True : Language_codes(i).is_x64 = True : Language_codes(i).LongName = "Luxembourgish"
         i += 1 : Language_codes(i).ShortL = "qup" : Language_codes(i).LongL = "quz-PE" : Language_codes(i).is_x86 = True : Language_codes(i).is_x64 = False : Language_codes(i).LongName = "Quechua"
         i += 1 : Language_codes(i).ShortL = "kkz" : Language_codes(i).LongL = "kk-KZ" : Language_codes(i).is_x86 = True : Language_codes(i).is_x64 = False : Language_codes(i).LongName = "Kazakh"
-        i += 1 : Language_codes(i).ShortL = "non" : Language_codes(i).LongL = "nn-NO" : Language_codes(i).is_x86 = True : Language_codes(i).is_x64 = True : Language_codes(i).LongName = "Norwegian (Nynorsk)" : Number_of_LIPPacks = W2012R2EssentialsSBS
+        i += 1 : Language_codes(i).ShortL = "non" : Language_codes(i).LongL = "nn-NO" : Language_codes(i).is_x86 = True : Language_codes(i).is_x64 = True : Language_codes(i).LongName = "Norwegian (Nynorsk)" : Number_of_LIPPacks = i
         ' From here to the end, the rows are in ascending order of ShortL. The fourteen rows above
         ' are not in that order.
         i += 1 : Language_codes(i).ShortL = "afk" : Language_codes(i).LongL = "af-ZA" : Language_codes(i).is_x86 = True : Language_codes(i).is_x64 = False : Language_codes(i).LongName = "Afrikaans"

@@ -19,8 +19,7 @@ Partial Module MainProgram
         ErrorText = "Bad File Format" & vbCrLf
         Try
             ' CheckLine(1) to (11) hold the expected starts of the header lines, counted from 1.
-            ' The slots indexed by the named constants hold the title row and the prefixes used to
-            ' sort data rows.
+            ' Slots 12 to 17 hold the title row, the prefixes used to sort data rows and the last line.
             CheckLine(1) = "Current Edition :"
             CheckLine(2) = ""
             CheckLine(3) = "Deployment Image Servicing and Management tool"
@@ -32,12 +31,12 @@ Partial Module MainProgram
             CheckLine(9) = ""
             CheckLine(10) = ""
             CheckLine(11) = "----------------------------------------------------------------------------------------------------------------- | ---------- | --------------- | ----------------"
-            CheckLine(W81PE_arm) = "Package Identity                                                                                                  | State      | Release Type    | Install Time"
-            CheckLine(W2012R2MPS) = CheckLine(9)
-            CheckLine(W2012R2EssentialsSBS) = "Microsoft-Windows-"
-            CheckLine(W81PE_x64_WINRE) = "Package_for_KB"
-            CheckLine(W81PE_x86_WINRE) = ""
-            CheckLine(W81PE_arm_WINRE) = "The operation completed successfully."
+            CheckLine(12) = "Package Identity                                                                                                  | State      | Release Type    | Install Time"
+            CheckLine(13) = CheckLine(9)
+            CheckLine(14) = "Microsoft-Windows-"
+            CheckLine(15) = "Package_for_KB"
+            CheckLine(16) = ""
+            CheckLine(17) = "The operation completed successfully."
             Dim Myunicode As New System.Text.UnicodeEncoding
             Dim myAscII As New System.Text.ASCIIEncoding
             Dim MyEncoding As System.Text.Encoding
@@ -182,7 +181,7 @@ Partial Module MainProgram
                         ' The column-title row must have its "|" in the same columns, so the
                         ' expected title row starts as this separator with dashes turned into
                         ' spaces. The titles are written into it on the next pass.
-                        CheckLine(W81PE_arm) = Replace(CheckLine(11), "-", " ")
+                        CheckLine(12) = Replace(CheckLine(11), "-", " ")
                         If Mid$(Txt1, 1, Len(CheckLine(h))) <> CheckLine(h) Then
                             Exit Sub
                         End If
@@ -198,14 +197,14 @@ Partial Module MainProgram
                         ' taken from between the separator's columns and cannot reach a "|". The
                         ' comparison therefore passes only if the title row has " | " exactly
                         ' where the separator does.
-                        Mid$(CheckLine(W81PE_arm), 1) = line11words(1)
+                        Mid$(CheckLine(12), 1) = line11words(1)
 
-                        Mid$(CheckLine(W81PE_arm), line11length(1) + 2) = line11words(2)
+                        Mid$(CheckLine(12), line11length(1) + 2) = line11words(2)
 
-                        Mid$(CheckLine(W81PE_arm), line11length(2) + 2) = line11words(3)
+                        Mid$(CheckLine(12), line11length(2) + 2) = line11words(3)
 
-                        Mid$(CheckLine(W81PE_arm), line11length(3) + 2) = line11words(4)
-                        CheckLine(W81PE_arm) = RTrim(CheckLine(W81PE_arm))
+                        Mid$(CheckLine(12), line11length(3) + 2) = line11words(4)
+                        CheckLine(12) = RTrim(CheckLine(12))
                         If Mid$(Txt1, 1, Len(CheckLine(h))) <> CheckLine(h) Then
                             Exit Sub
                         End If
@@ -276,7 +275,7 @@ skip_lang_check:
                 MyPack.ReleaseType = RTrim(MyPack.ReleaseType)
                 If RTrim(Mid$(Txt1, line11length(3) + 2, lpunknown)) <> "" Then
                     InstallTimeHeader = RTrim(Mid$(Txt1, line11length(3) + 2, lpunknown))
-                    If lpunknown <= W81PE_x86_WINRE Then
+                    If lpunknown <= 16 Then
                         MyPack.InstallTime = InstallTimeHeader
                     Else
                         MyPack.InstallTime = InstallTimeHeader
@@ -291,9 +290,9 @@ skip_lang_check:
                 Dim found_a_winRePack As Boolean = False
                 Dim LDR_Pack As Boolean = False
                 Dim checkname As String = ""
-                If Mid$(Txt1, 1, Len(CheckLine(W2012R2EssentialsSBS))) = CheckLine(W2012R2EssentialsSBS) Then
+                If Mid$(Txt1, 1, Len(CheckLine(14))) = CheckLine(14) Then
                     found_a_topLevelPack = True
-                    checkname = Mid$(MyPack.Identity, W81PE_x86_BOOT1)
+                    checkname = Mid$(MyPack.Identity, Len(CheckLine(14)) + 1)
 
                 End If
                 ' The rename stops the "_for_KB" search below from treating this language pack as
@@ -302,9 +301,9 @@ skip_lang_check:
                 If Txt1.StartsWith("LanguagePack-Update_for_KB2919355") Then
                     MyPack.Identity = MyPack.Identity.Replace("LanguagePack-Update_for_KB2919355", "LanguagePack-Update_KB2919355")
                 End If
-                If Mid$(Txt1, 1, Len(CheckLine(W81PE_x64_WINRE))) = CheckLine(W81PE_x64_WINRE) Then
+                If Mid$(Txt1, 1, Len(CheckLine(15))) = CheckLine(15) Then
                     found_a_winRePack = True
-                    checkname = Mid$(MyPack.Identity, W81PE_x64_WINRE)
+                    checkname = Mid$(MyPack.Identity, Len(CheckLine(15)) + 1)
                 Else
                     Dim pp As Long
                     ' Any other identity containing "_for_KB" is marked "BAD" before its name is
@@ -382,7 +381,7 @@ Pack_is_verified:
                 cp = InStr(checkname, "~")
                 ' The second argument of Convert.ToInt64 is the radix. Text that is not a number
                 ' in that radix throws and ends the parse through the Catch.
-                MyPack.HexCode = Convert.ToInt64(Mid$(checkname, 1, cp - 1), W81PE_x86_WINRE)
+                MyPack.HexCode = Convert.ToInt64(Mid$(checkname, 1, cp - 1), 16)
                 checkname = Mid$(checkname, cp + 1)
 
                 cp = InStr(checkname, "~")
