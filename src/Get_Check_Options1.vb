@@ -550,7 +550,7 @@ Public Class Get_Check_Options1
             EssConnector_TEXT.ForeColor = Color.Red
             Check_for_EssConnector.Checked = False
             EssConnector_TEXT.Text = "not found"
-            If MainProgram.Foundation_is_Embedded = True Or MainProgram.Foundation_is_PE = True Or MainProgram.FoundationTypeInp = 6 Or MainProgram.Foundation_is_arm = True Then
+            If MainProgram.Foundation_is_Embedded = True Or MainProgram.Foundation_is_PE = True Or MainProgram.FoundationTypeInp = MainProgram.W2012R2HyperV Or MainProgram.Foundation_is_arm = True Then
                 Check_for_EssConnector.Enabled = False
                 ToolTip1.SetToolTip(Check_for_EssConnector, "Doesn't apply!" + vbNewLine + "You cannot check this box!")
             Else
@@ -609,7 +609,7 @@ Public Class Get_Check_Options1
             WindowsActivation_TEXT.ForeColor = Color.Red
             Check_for_WindowsActivation.Checked = False
             WindowsActivation_TEXT.Text = "not found"
-            If MainProgram.Foundation_is_Embedded = True Or MainProgram.FoundationTypeInp = 4 Or MainProgram.Foundation_is_PE = True Then
+            If MainProgram.Foundation_is_Embedded = True Or MainProgram.FoundationTypeInp = MainProgram.W2012R2core Or MainProgram.Foundation_is_PE = True Then
                 Check_for_WindowsActivation.Enabled = False
                 ToolTip1.SetToolTip(Check_for_WindowsActivation, "Doesn't apply!" + vbNewLine + "You cannot check this box!")
             Else
@@ -669,7 +669,7 @@ Public Class Get_Check_Options1
 
             CameraCodec_TEXT.Text = "not found"
             ' Camera Codec can be ticked only for FoundationTypeInp 1, 2 or 3.
-            If MainProgram.FoundationTypeInp = 1 Or MainProgram.FoundationTypeInp = 2 Or MainProgram.FoundationTypeInp = 3 Then
+            If MainProgram.FoundationTypeInp = MainProgram.W81x64 Or MainProgram.FoundationTypeInp = MainProgram.W81x86 Or MainProgram.FoundationTypeInp = MainProgram.W81arm Then
                 Check_for_CameraCodec.Enabled = True
                 ToolTip1.SetToolTip(Check_for_CameraCodec, "Microsoft Camera Codec not found!" + vbNewLine + "If this box is unchecked, Microsoft Camera Codec updates will be treated as removable!" + vbNewLine + "If you check this box, BRITENIX will search for missing Microsoft Camera Codec updates!")
             Else
@@ -749,7 +749,7 @@ Public Class Get_Check_Options1
             IE12_TEXT.ForeColor = Color.Red
             IE12_TEXT.Text = "IE12 not found"
             ' FoundationTypeInp 4 and PE block IE12 here, whatever IE12_change_possible says.
-            If MainProgram.FoundationTypeInp = 4 Or MainProgram.Foundation_is_PE = True Then
+            If MainProgram.FoundationTypeInp = MainProgram.W2012R2core Or MainProgram.Foundation_is_PE = True Then
                 ToolTip1.SetToolTip(Check_for_IE12, "IE12 cannot be installed!" + vbNewLine + "You cannot check this box!")
                 Check_for_IE12.Checked = False
                 Check_for_IE12.Enabled = False
@@ -954,7 +954,7 @@ Public Class Get_Check_Options1
             WinHelp_change_possible = True
             NTBackup_change_possible = True
         End If
-        If MainProgram.Foundation_is_Embedded = True Or MainProgram.Foundation_is_PE = True Or MainProgram.Foundation_is_arm = True Or MainProgram.FoundationTypeInp = 6 Then
+        If MainProgram.Foundation_is_Embedded = True Or MainProgram.Foundation_is_PE = True Or MainProgram.Foundation_is_arm = True Or MainProgram.FoundationTypeInp = MainProgram.W2012R2HyperV Then
             EssConnector_change_possible = False
         Else
             EssConnector_change_possible = True
@@ -963,7 +963,7 @@ Public Class Get_Check_Options1
         ' other additions box never forces it.
         GetWindowsX_change_possible = False
 
-        If MainProgram.FoundationTypeInp = 1 Or MainProgram.FoundationTypeInp = 2 Or MainProgram.FoundationTypeInp = 3 Then
+        If MainProgram.FoundationTypeInp = MainProgram.W81x64 Or MainProgram.FoundationTypeInp = MainProgram.W81x86 Or MainProgram.FoundationTypeInp = MainProgram.W81arm Then
             CameraCodec_change_possible = True
         Else
             CameraCodec_change_possible = False
@@ -978,7 +978,7 @@ Public Class Get_Check_Options1
         ' False on a new instance.
         MediaPackServer_change_possible = False
         Select Case MainProgram.FoundationTypeInp
-            Case 7
+            Case MainProgram.W2012R2Foundation
                 Server_Addition_change_possible = True
                 HybridCloud_change_possible = True
                 MediaPackServer_change_possible = False
@@ -991,7 +991,7 @@ Public Class Get_Check_Options1
                 WUC_change_possible = True
                 BrowserChoice_change_possible = False
                 MediaPackServer_change_possible = False
-            Case 4
+            Case MainProgram.W2012R2core
                 Server_Addition_change_possible = True
                 HybridCloud_change_possible = True
                 MediaPackServer_change_possible = False
@@ -1004,7 +1004,7 @@ Public Class Get_Check_Options1
                 WUC_change_possible = True
                 BrowserChoice_change_possible = False
                 MediaPackServer_change_possible = True
-            Case 5
+            Case MainProgram.W2012R2server
                 Server_Addition_change_possible = True
                 HybridCloud_change_possible = True
                 MediaPackServer_change_possible = True
@@ -1017,7 +1017,7 @@ Public Class Get_Check_Options1
                 WUC_change_possible = True
                 BrowserChoice_change_possible = False
                 MediaPackServer_change_possible = True
-            Case 13
+            Case MainProgram.W2012R2MPS
                 Server_Addition_change_possible = True
                 HybridCloud_change_possible = True
                 MediaPackServer_change_possible = False
@@ -1030,7 +1030,7 @@ Public Class Get_Check_Options1
                 WUC_change_possible = True
                 BrowserChoice_change_possible = False
                 MediaPackServer_change_possible = True
-            Case 14
+            Case MainProgram.W2012R2EssentialsSBS
                 Server_Addition_change_possible = True
                 HybridCloud_change_possible = True
                 MediaPackServer_change_possible = False
@@ -1044,7 +1044,7 @@ Public Class Get_Check_Options1
                 BrowserChoice_change_possible = False
                 MediaPackServer_change_possible = True
 
-            Case 8, 9
+            Case MainProgram.W2012R2StorageStd, MainProgram.W2012R2StorageWG
                 Server_Addition_change_possible = True
                 HybridCloud_change_possible = True
                 MediaPackServer_change_possible = False
@@ -1056,7 +1056,7 @@ Public Class Get_Check_Options1
                 WIF_change_possible = True
                 WUC_change_possible = True
                 BrowserChoice_change_possible = False
-            Case 1, 2
+            Case MainProgram.W81x64, MainProgram.W81x86
                 'ServerAddition
                 Server_Addition_change_possible = False
                 'HybridCloud
@@ -1085,7 +1085,7 @@ Public Class Get_Check_Options1
                 WUC_change_possible = True
                 'BrowserChoice
                 BrowserChoice_change_possible = True
-            Case 3
+            Case MainProgram.W81arm
                 Server_Addition_change_possible = False
                 HybridCloud_change_possible = False
                 MediaPackServer_change_possible = False
@@ -1097,7 +1097,7 @@ Public Class Get_Check_Options1
                 WIF_change_possible = False
                 WUC_change_possible = True
                 BrowserChoice_change_possible = False
-            Case 15, 16, 17, 18, 19, 20, 21, 22, 23, 24
+            Case MainProgram.W81PE_x64_WINRE To MainProgram.W81PE_W2012R2_BOOT2
                 Server_Addition_change_possible = False
                 HybridCloud_change_possible = False
                 MediaPackServer_change_possible = False

@@ -105,7 +105,7 @@ Public Class Get_Check_Options2
                 USE_IIS.Checked = False
             End If
 
-            If FoundationTypeInp = 6 Then
+            If FoundationTypeInp = W2012R2HyperV Then
                 MSMQ_NUM.ForeColor = System.Drawing.Color.Red
                 USE_MSMQ.Enabled = False
                 USE_MSMQ.Checked = False
@@ -122,7 +122,7 @@ Public Class Get_Check_Options2
             End If
 
             ' Media is allowed only for types 8 and 9 or a client foundation.
-            If Not (FoundationTypeInp = 8 Or FoundationTypeInp = 9 Or Foundation_is_Client) Then
+            If Not (FoundationTypeInp = W2012R2StorageStd Or FoundationTypeInp = W2012R2StorageWG Or Foundation_is_Client) Then
                 WMP_NUM.ForeColor = System.Drawing.Color.Red
                 USE_WMP.Enabled = False
                 USE_WMP.Checked = False
@@ -159,13 +159,13 @@ Public Class Get_Check_Options2
 
             ' Runs after the Hyper-V check above, so type 6 forces Hyper-V kept even when it is
             ' not possible.
-            If FoundationTypeInp = 6 Then
+            If FoundationTypeInp = W2012R2HyperV Then
                 USE_HyperV.Enabled = False
                 USE_HyperV.Checked = True
             End If
 
             ' remoteFX is allowed only for type 5.
-            If FoundationTypeInp <> 5 Then
+            If FoundationTypeInp <> W2012R2server Then
                 remoteFX_NUM.ForeColor = System.Drawing.Color.Red
                 USE_remoteFX.Enabled = False
                 USE_remoteFX.Checked = False
@@ -187,12 +187,12 @@ Public Class Get_Check_Options2
             spsuperseded_NOT_RUN.Visible = RTM_FILES_FOUND
 
             Select Case FoundationTypeInp
-                Case 4
-                Case 5, 13
-                Case 14
-                Case 1
-                Case 2
-                Case 3
+                Case W2012R2core
+                Case W2012R2server, W2012R2MPS
+                Case W2012R2EssentialsSBS
+                Case W81x64
+                Case W81x86
+                Case W81arm
             End Select
 
             ' Runs after the VMdriver check above, so on a server the box is locked and checked

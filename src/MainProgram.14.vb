@@ -591,7 +591,7 @@ Partial Module MainProgram
 
 
                 ' RemoteFx counts only when FoundationTypeInp is 4 or 5.
-                If .Is_RemoteFx_update And (FoundationTypeInp = 5 Or FoundationTypeInp = 4) Then
+                If .Is_RemoteFx_update And (FoundationTypeInp = W2012R2server Or FoundationTypeInp = W2012R2core) Then
                     add_counters(Index, count_in, count_ref, count_Add, count_remove)
                     i_TO_ADD = True
                 End If

@@ -733,11 +733,11 @@ Pack_is_verified:
 
                                 Select Case MyPack.Plattform
                                     Case "x86"
-                                        FoundationType = 2
+                                        FoundationType = W81x86
                                     Case "x64"
-                                        FoundationType = 1
+                                        FoundationType = W81x64
                                     Case "arm"
-                                        FoundationType = 3
+                                        FoundationType = W81arm
                                         Foundation_is_arm = True
                                 End Select
                             End If
@@ -797,13 +797,13 @@ Pack_is_verified:
                             If FoundationType = 0 Then
                                 Select Case ainput(0)
                                     Case "Current Edition : ServerWinFoundation"
-                                        FoundationType = 7
+                                        FoundationType = W2012R2Foundation
                                     Case "Current Edition : ServerStorageStandard"
-                                        FoundationType = 8
+                                        FoundationType = W2012R2StorageStd
                                     Case "Current Edition : ServerStorageWorkgroup"
-                                        FoundationType = 9
+                                        FoundationType = W2012R2StorageWG
                                     Case "Current Edition : ServerDatacenter", "Current Edition : ServerStandard"
-                                        FoundationType = 4
+                                        FoundationType = W2012R2core
                                     Case Else
                                         FoundationType = -7
                                 End Select
@@ -831,7 +831,7 @@ Pack_is_verified:
                             If MyPack.VersionText = "6.3.9600.16384" Then
                                 MyPack.KB = 1
                             End If
-                            FoundationType = 6
+                            FoundationType = W2012R2HyperV
 
                         Case "ServerCore-Package", "ServerCore-SKU-Foundation-Package"
                             If MyPack.VersionText = "6.3.9600.16384" Then
@@ -859,12 +859,12 @@ Pack_is_verified:
                             If MyPack.VersionText = "6.3.9600.16384" Then
                                 MyPack.KB = 1
                             End If
-                            FoundationType = 4
+                            FoundationType = W2012R2core
                         Case "Security-SPP-Component-SKU-ServerDatacenter-GVLK-Package"
                             If MyPack.VersionText = "6.3.9600.16384" Then
                                 MyPack.KB = 1
                             End If
-                            FoundationType = 4
+                            FoundationType = W2012R2core
                         Case "MediaFeaturePack-OOB-Package-TopLevel"
                             If MyPack.VersionText = "6.3.9600.16384" Then
                                 MyPack.KB = 2929699

@@ -695,7 +695,7 @@ Partial Module MainProgram
 
         End If
         ' Values 4 and 6 add nothing here; every other value of FoundationTypeInp adds 3014442.
-        If FoundationTypeInp = 4 Or FoundationTypeInp = 6 Then
+        If FoundationTypeInp = W2012R2core Or FoundationTypeInp = W2012R2HyperV Then
 
         Else
             NumberOfSatisfyWU_Updates += 1
