@@ -60,8 +60,8 @@ Partial Module DownloadLinks
 
             ' This is a plain substring replace on all three architecture links. Any link
             ' containing the old host text is rewritten, and a link without it is left as it is.
-            RepaceLink(Direct_Link(i), "http://hotfixv4.microsoft.com", "https://hotfixv4.trafficmanager.net")
-            RepaceLink(Direct_Link(i), "http://fg.v4", "http://fg.ds")
+            ReplaceLink(Direct_Link(i), "http://hotfixv4.microsoft.com", "https://hotfixv4.trafficmanager.net")
+            ReplaceLink(Direct_Link(i), "http://fg.v4", "http://fg.ds")
         Next
 
         ' srt and rank are zero-based with AnzDirectLinks slots, while Direct_Link and Update2
@@ -99,7 +99,7 @@ Partial Module DownloadLinks
     ''' have x64, x86 and arm set to a non-Nothing string, even if only "no download link", because
     ''' Replace and ToLower are called on each.
     ''' </summary>
-    Public Sub RepaceLink(ByRef Direct_Link As Update_links, oldString As String, newString As String)
+    Public Sub ReplaceLink(ByRef Direct_Link As Update_links, oldString As String, newString As String)
 
         Direct_Link.x64 = Direct_Link.x64.Replace(oldString, newString)
         Direct_Link.x86 = Direct_Link.x86.Replace(oldString, newString)

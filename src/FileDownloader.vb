@@ -125,8 +125,8 @@ Public Class FileDownloader
         Dim iBytesRead As Integer
         Dim iTotalBytesRead As Long
         Dim BufferLen As Integer = 512
-        Dim TryFirstLink As Boolean = False
-        Dim FileExistOfTryFirstLink As file_exsists
+        Dim Skip_Third_Link As Boolean = False
+        Dim FileExistOfLink As file_exsists
         Dim second_try As Boolean = False
 
 
@@ -139,7 +139,7 @@ Public Class FileDownloader
         Try
             ReDim arrData(BufferLen)
             ReDim arrData(BufferLen)
-            TryFirstLink = False
+            Skip_Third_Link = False
             If URL1 = "" Then
                 RaiseEvent FileDownloadFailed(Nothing, "bad link")
                 DownloadFileWithProgress = False
@@ -151,14 +151,14 @@ Public Class FileDownloader
                 Exit Function
             End If
             Do
-                FileExistOfTryFirstLink = file_exsists.unkown
+                FileExistOfLink = file_exsists.unkown
 
                 ' see if the file exists
-                FileExistOfTryFirstLink = FileExists(URL1)
-                If URL1.StartsWith("https://hotfixv4.trafficmanager.net") And (FileExistOfTryFirstLink = file_exsists.trust_fail Or FileExistOfTryFirstLink = file_exsists.time_out) Then
+                FileExistOfLink = FileExists(URL1)
+                If URL1.StartsWith("https://hotfixv4.trafficmanager.net") And (FileExistOfLink = file_exsists.trust_fail Or FileExistOfLink = file_exsists.time_out) Then
                     URL1 = URL1.Replace("https://hotfixv4.trafficmanager.net", "https://hotfixv4.microsoft.com")
                     Continue Do
-                ElseIf FileExistOfTryFirstLink = file_exsists.not_found Then
+                ElseIf FileExistOfLink = file_exsists.not_found Then
                     If URL1.StartsWith("http://fg.ds") Then
                         URL1 = URL1.Replace("http://fg.ds", "http://fg.v4")
                         Continue Do
@@ -166,11 +166,11 @@ Public Class FileDownloader
                     Dim endLoop As Boolean = False
 
 
-                    If URL1.Contains("OLD for BAD") Then TryFirstLink = True
-                    If (Not TryFirstLink) And (Not URL2.Contains("OLD for BAD")) And (Not URL3 = "") Then
+                    If URL1.Contains("OLD for BAD") Then Skip_Third_Link = True
+                    If (Not Skip_Third_Link) And (Not URL2.Contains("OLD for BAD")) And (Not URL3 = "") Then
                         URL1 = URL3
                         urlnum = 3
-                        TryFirstLink = True
+                        Skip_Third_Link = True
                     Else
                         If Not URL2 = "" Then
                             If URL2.StartsWith("no download link") Then
@@ -307,16 +307,16 @@ Public Class FileDownloader
                     My.Computer.FileSystem.CreateDirectory(myTempFolder)
                     If URL1.Contains("x86-x64") Then
                         Dim x64directory As String = ""
-                        Dim Err As Integer = 0
+                        Dim ErrorLevel As Integer = 0
                         Dim new_temp_filename As String = myTempFilename & ".exe"
                         IO.File.Move(myTempFilename, new_temp_filename)
                         myTempFilename = new_temp_filename
                         If URL1.Contains("Windows8.1") Then
-                            Err = ShellWithErrorLevelCode(myTempFilename, "-y -o" & Chr(34) & myTempFolder & Chr(34))
+                            ErrorLevel = ShellWithErrorLevelCode(myTempFilename, "-y -o" & Chr(34) & myTempFolder & Chr(34))
                         Else
-                            Err = ShellWithErrorLevelCode(myTempFilename, "/q /x:" & Chr(34) & myTempFolder & Chr(34))
+                            ErrorLevel = ShellWithErrorLevelCode(myTempFilename, "/q /x:" & Chr(34) & myTempFolder & Chr(34))
                         End If
-                        If Not Err = 0 Then
+                        If Not ErrorLevel = 0 Then
                             RaiseEvent FileDownloadFailed(Nothing, "Error extracting file")
                             DownloadFileWithProgress = False
                             Exit Function

@@ -33,7 +33,7 @@ Partial Class Get_Check_Options2
         Me.Testlauf = New System.Windows.Forms.Label()
         Me.Filiale = New System.Windows.Forms.Label()
         Me.CheckBox_superseded = New System.Windows.Forms.CheckBox()
-        Me.Check_SatisfyWU = New System.Windows.Forms.CheckBox()
+        Me.Check_GDR_LDR = New System.Windows.Forms.CheckBox()
         Me.Outputfilename = New System.Windows.Forms.Label()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -214,18 +214,18 @@ Partial Class Get_Check_Options2
         Me.CheckBox_superseded.Text = "remove &superseded updates"
         Me.CheckBox_superseded.UseVisualStyleBackColor = True
         '
-        'Check_SatisfyWU
+        'Check_GDR_LDR
         '
-        Me.Check_SatisfyWU.AutoSize = True
-        Me.Check_SatisfyWU.Enabled = False
-        Me.Check_SatisfyWU.Location = New System.Drawing.Point(16, 479)
-        Me.Check_SatisfyWU.Margin = New System.Windows.Forms.Padding(4)
-        Me.Check_SatisfyWU.Name = "Check_GDR_LDR"
-        Me.Check_SatisfyWU.Size = New System.Drawing.Size(273, 17)
-        Me.Check_SatisfyWU.TabIndex = 11
-        Me.Check_SatisfyWU.Text = "only install the &LDR package of a GDR/LDR update"
-        Me.ToolTip1.SetToolTip(Me.Check_SatisfyWU, resources.GetString("Check_GDR_LDR.ToolTip"))
-        Me.Check_SatisfyWU.UseVisualStyleBackColor = True
+        Me.Check_GDR_LDR.AutoSize = True
+        Me.Check_GDR_LDR.Enabled = False
+        Me.Check_GDR_LDR.Location = New System.Drawing.Point(16, 479)
+        Me.Check_GDR_LDR.Margin = New System.Windows.Forms.Padding(4)
+        Me.Check_GDR_LDR.Name = "Check_GDR_LDR"
+        Me.Check_GDR_LDR.Size = New System.Drawing.Size(273, 17)
+        Me.Check_GDR_LDR.TabIndex = 11
+        Me.Check_GDR_LDR.Text = "only install the &LDR package of a GDR/LDR update"
+        Me.ToolTip1.SetToolTip(Me.Check_GDR_LDR, resources.GetString("Check_GDR_LDR.ToolTip"))
+        Me.Check_GDR_LDR.UseVisualStyleBackColor = True
         '
         'Outputfilename
         '
@@ -1138,7 +1138,7 @@ Partial Class Get_Check_Options2
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.Outputfilename)
-        Me.Controls.Add(Me.Check_SatisfyWU)
+        Me.Controls.Add(Me.Check_GDR_LDR)
         Me.Controls.Add(Me.CheckBox_superseded)
         Me.Controls.Add(Me.LogoPictureBox)
         Me.Controls.Add(Me.Filiale)
@@ -1170,7 +1170,7 @@ Partial Class Get_Check_Options2
     Friend WithEvents Filiale As System.Windows.Forms.Label
     Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents CheckBox_superseded As System.Windows.Forms.CheckBox
-    Friend WithEvents Check_SatisfyWU As System.Windows.Forms.CheckBox
+    Friend WithEvents Check_GDR_LDR As System.Windows.Forms.CheckBox
     Friend WithEvents Outputfilename As System.Windows.Forms.Label
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -3,7 +3,7 @@ Public Class Get_Check_Options2
     Dim blick As String
 
     ''' <summary>
-    ''' Holds the user's choice for Check_SatisfyWU while that box is forced off, so it can be
+    ''' Holds the user's choice for Check_GDR_LDR while that box is forced off, so it can be
     ''' restored once both prerequisites are checked again.
     ''' </summary>
     Dim Old_Check_GDR_LDR_Checked As Boolean
@@ -18,7 +18,7 @@ Public Class Get_Check_Options2
         NeinClicked = False
 
         Check_for_superseded = CheckBox_superseded.Checked
-        Check_for_GDR_if_LDR_present = Check_SatisfyWU.Checked
+        Check_for_GDR_if_LDR_present = Check_GDR_LDR.Checked
 
 
         ' If the progress display is showing, hide it; otherwise lock the three cleanup boxes so
@@ -30,7 +30,7 @@ Public Class Get_Check_Options2
         Else
             CheckBox_superseded.Enabled = False
             CheckBox_BF.Enabled = False
-            Check_SatisfyWU.Enabled = False
+            Check_GDR_LDR.Enabled = False
         End If
 
 
@@ -47,18 +47,18 @@ Public Class Get_Check_Options2
     End Sub
 
     ''' <summary>
-    ''' Check_SatisfyWU is usable only while both "superseded" and "forced LDR" are checked.
+    ''' Check_GDR_LDR is usable only while both "superseded" and "forced LDR" are checked.
     ''' USE_BF_CheckedChanged repeats this rule, so keep the two in step.
     ''' </summary>
-    Private Sub Check1_click(sender As Object, e As EventArgs) Handles CheckBox_superseded.CheckedChanged
+    Private Sub Superseded_click(sender As Object, e As EventArgs) Handles CheckBox_superseded.CheckedChanged
 
         If CheckBox_superseded.Checked = True And CheckBox_BF.Checked Then
-            Check_SatisfyWU.Enabled = True
-            Check_SatisfyWU.Checked = Old_Check_GDR_LDR_Checked
+            Check_GDR_LDR.Enabled = True
+            Check_GDR_LDR.Checked = Old_Check_GDR_LDR_Checked
         Else
-            Check_SatisfyWU.Enabled = False
-            If CheckBox_BF.Checked Then Old_Check_GDR_LDR_Checked = Check_SatisfyWU.Checked
-            Check_SatisfyWU.Checked = False
+            Check_GDR_LDR.Enabled = False
+            If CheckBox_BF.Checked Then Old_Check_GDR_LDR_Checked = Check_GDR_LDR.Checked
+            Check_GDR_LDR.Checked = False
         End If
 
     End Sub
@@ -69,12 +69,12 @@ Public Class Get_Check_Options2
         ' the form is shown again.
         Static done As Boolean
         If Not done Then
-            Dim blub = Me.Size
-            blub.Width = blub.Width - 18
+            Dim Scroll_Size = Me.Size
+            Scroll_Size.Width = Scroll_Size.Width - 18
             ' Example at a current scale height of 96: 700 - (0.25 * 96 + 18) = 658.
-            blub.Height = blub.Height - (0.25 * Me.CurrentAutoScaleDimensions.Height + 18)
+            Scroll_Size.Height = Scroll_Size.Height - (0.25 * Me.CurrentAutoScaleDimensions.Height + 18)
 
-            Me.AutoScrollMinSize = blub
+            Me.AutoScrollMinSize = Scroll_Size
 
             done = True
         End If
@@ -171,15 +171,15 @@ Public Class Get_Check_Options2
                 USE_remoteFX.Checked = False
             End If
 
-            ' Setting this can fire Check1_click, which may already change Check_SatisfyWU.
+            ' Setting this can fire Superseded_click, which may already change Check_GDR_LDR.
             CheckBox_superseded.Checked = Check_for_superseded
 
-            Check_SatisfyWU.Enabled = Check_for_superseded And
+            Check_GDR_LDR.Enabled = Check_for_superseded And
                                         CheckBox_BF.Checked
 
-            ' A locked prerequisite also locks Check_SatisfyWU, even if it is checked.
+            ' A locked prerequisite also locks Check_GDR_LDR, even if it is checked.
             If Not CheckBox_superseded.Enabled Or Not CheckBox_BF.Enabled Then
-                Check_SatisfyWU.Enabled = False
+                Check_GDR_LDR.Enabled = False
             End If
 
             ToolTip1.SetToolTip(CheckBox_superseded, "If this box is checked all superseded updates will be removed.")
@@ -306,12 +306,12 @@ Public Class Get_Check_Options2
 
 
         If CheckBox_superseded.Checked = True And CheckBox_BF.Checked Then
-            Check_SatisfyWU.Enabled = True
-            Check_SatisfyWU.Checked = Old_Check_GDR_LDR_Checked
+            Check_GDR_LDR.Enabled = True
+            Check_GDR_LDR.Checked = Old_Check_GDR_LDR_Checked
         Else
-            Check_SatisfyWU.Enabled = False
-            If CheckBox_superseded.Checked Then Old_Check_GDR_LDR_Checked = Check_SatisfyWU.Checked
-            Check_SatisfyWU.Checked = False
+            Check_GDR_LDR.Enabled = False
+            If CheckBox_superseded.Checked Then Old_Check_GDR_LDR_Checked = Check_GDR_LDR.Checked
+            Check_GDR_LDR.Checked = False
         End If
     End Sub
 
@@ -446,7 +446,7 @@ Public Class Get_Check_Options2
     ''' <summary>
     ''' Hiding the preview option does not clear its Checked state.
     ''' </summary>
-    Private Sub SatisfyWU_Clich(sender As Object, e As EventArgs) Handles CheckBox_SatisfyWU.CheckedChanged
+    Private Sub SatisfyWU_Click(sender As Object, e As EventArgs) Handles CheckBox_SatisfyWU.CheckedChanged
 
         If CheckBox_SatisfyWU.Checked Then
             CheckBox_Remove_preview_SatisfyWU.Visible = True

@@ -11,7 +11,7 @@ Imports System.IO.Compression
 Partial Module MainProgram
 
     Public Sub Compress_File(ByRef Reference_file As String)
-        Dim lastSQL As DateTime
+        Dim Last_Write_Time As DateTime
         Dim originalFileInfo = New FileInfo(Reference_file)
 
         Using originalFileStream = originalFileInfo.OpenRead()
@@ -27,13 +27,13 @@ Partial Module MainProgram
                 End Using
             End Using
             'set same timestamp
-            lastSQL = My.Computer.FileSystem.GetFileInfo(Reference_file).LastWriteTime
-            File.SetLastWriteTime(compressedFileName, lastSQL)
+            Last_Write_Time = My.Computer.FileSystem.GetFileInfo(Reference_file).LastWriteTime
+            File.SetLastWriteTime(compressedFileName, Last_Write_Time)
         End Using
     End Sub
 
     Private Sub Decompress_File(ByRef Reference_file As String, ByVal newFileName As String)
-        Dim lastSQL As DateTime
+        Dim Last_Write_Time As DateTime
 
         Dim originalFileInfo = New FileInfo(Reference_file)
 
@@ -54,8 +54,8 @@ Partial Module MainProgram
             End Using
 
             'set same timestamp
-            lastSQL = My.Computer.FileSystem.GetFileInfo(Reference_file).LastWriteTime
-            File.SetLastWriteTime(newFileName, lastSQL)
+            Last_Write_Time = My.Computer.FileSystem.GetFileInfo(Reference_file).LastWriteTime
+            File.SetLastWriteTime(newFileName, Last_Write_Time)
         End Using
     End Sub
 
@@ -167,14 +167,14 @@ New_version_found:
             version_link = version_link.Replace(" m", "")
             hwrs.Close()
             If File.Exists(IO.Directory.GetCurrentDirectory() & "\BRITENIX W8.1 UpdateChecker-Beta-v." & version_link & ".zip") = False Then
-                Dim Record_Version As MsgBoxResult = MsgBox("New BRITENIX for Win8.1 version " & version_link & " available! " & vbCrLf & "Download this version ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "New BRITENIX for Win8.1")
+                Dim Download_Answer As MsgBoxResult = MsgBox("New BRITENIX for Win8.1 version " & version_link & " available! " & vbCrLf & "Download this version ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "New BRITENIX for Win8.1")
 
-                Dim record_thread As Thread
-                If Record_Version = MsgBoxResult.Yes Then
+                Dim Download_Thread As Thread
+                If Download_Answer = MsgBoxResult.Yes Then
                     Dim download As Table.Download = New Table.Download
                     download.getout = getout
-                    record_thread = New Thread(AddressOf download.DownLoad_BRITENIX_Version)
-                    record_thread.Priority = ThreadPriority.Lowest 'niedriges Prio
+                    Download_Thread = New Thread(AddressOf download.DownLoad_BRITENIX_Version)
+                    Download_Thread.Priority = ThreadPriority.Lowest 'niedriges Prio
                     temp_filepath.URL1 = "http://patch-portal.example/download/BRITENIX W8.1 UpdateChecker-Beta-v." & version_link & ".zip"
                     temp_filepath.URL2 = ""
                     temp_filepath.URL3 = ""
@@ -186,7 +186,7 @@ New_version_found:
                     temp_filepath.Name_to_show = "BRITENIX W8.1 UpdateChecker-Beta-v." & version_link & ".zip"
 
                     show_download_details = "TRUE"
-                    record_thread.Start(temp_filepath)
+                    Download_Thread.Start(temp_filepath)
                     Exit Sub
                 End If
             Else
@@ -202,45 +202,45 @@ New_version_found:
     End Sub
 
     Public Function VersionText_to_Version(ByVal VersionText As String) As Version
-        Dim Version_Text_arr As Version
+        Dim Parsed_Version As Version
         Dim pos As Integer
 
         pos = VersionText.IndexOf(".")
 
         If pos <> -1 Then
-            Version_Text_arr.Major = CInt(Val(VersionText.Substring(0, pos)))
+            Parsed_Version.Major = CInt(Val(VersionText.Substring(0, pos)))
             VersionText = VersionText.Substring(pos + 1)
         Else
-            Version_Text_arr.Major = CInt(Val(VersionText))
+            Parsed_Version.Major = CInt(Val(VersionText))
             VersionText = ""
         End If
 
         pos = VersionText.IndexOf(".")
         If pos <> -1 Then
-            Version_Text_arr.Minor = CInt(Val(VersionText.Substring(0, pos)))
+            Parsed_Version.Minor = CInt(Val(VersionText.Substring(0, pos)))
             VersionText = VersionText.Substring(pos + 1)
         Else
-            Version_Text_arr.Minor = CInt(Val(VersionText))
+            Parsed_Version.Minor = CInt(Val(VersionText))
             VersionText = ""
         End If
 
         pos = VersionText.IndexOf(".")
         If pos <> -1 Then
-            Version_Text_arr.Build = CInt(Val(VersionText.Substring(0, pos)))
+            Parsed_Version.Build = CInt(Val(VersionText.Substring(0, pos)))
             VersionText = VersionText.Substring(pos + 1)
         Else
-            Version_Text_arr.Build = CInt(Val(VersionText))
+            Parsed_Version.Build = CInt(Val(VersionText))
             VersionText = ""
         End If
 
         pos = VersionText.IndexOf(".")
         If pos <> -1 Then
-            Version_Text_arr.Revision = CInt(Val(VersionText.Substring(0, pos)))
+            Parsed_Version.Revision = CInt(Val(VersionText.Substring(0, pos)))
         Else
-            Version_Text_arr.Revision = CInt(Val(VersionText))
+            Parsed_Version.Revision = CInt(Val(VersionText))
         End If
 
-        Return Version_Text_arr
+        Return Parsed_Version
     End Function
 
     Public Function GetProgramVersion() As Version
@@ -255,7 +255,7 @@ New_version_found:
 
     Public Sub build_download_links()
         Dim gz_found As Boolean
-        Dim exit_do_loop As Boolean
+        Dim force_direct_link As Boolean
         Get_Update_Links()
         DownloadLinks.Get_Direct_Links()
 
@@ -353,9 +353,9 @@ New_version_found:
                 PackInput(super_ADD(x)).Down_load_path1 = PackInput(super_ADD(x)).Down_load_path1 & Chr(34)
             End If
 Load_from_2D_array:
-            exit_do_loop = False
-            Dim temp_result As String = DownloadLinks.Find_in_Direct_Links(PackInput(super_ADD(x)), exit_do_loop)
-            If (PackInput(super_ADD(x)).Down_load_path1.Contains("OLD for BAD")) = False And exit_do_loop = False Then
+            force_direct_link = False
+            Dim temp_result As String = DownloadLinks.Find_in_Direct_Links(PackInput(super_ADD(x)), force_direct_link)
+            If (PackInput(super_ADD(x)).Down_load_path1.Contains("OLD for BAD")) = False And force_direct_link = False Then
                 PackInput(super_ADD(x)).Down_load_path3 = Chr(34) & BRITENIX_path & Set_downloadfrom_folder_to_OLD_for_BAD() & "/" &
                                       PackInput(super_ADD(x)).filename
                 If gz_found Then
@@ -365,7 +365,7 @@ Load_from_2D_array:
             End If
 
             If temp_result <> "" Then
-                If exit_do_loop = True Then
+                If force_direct_link = True Then
                     PackInput(super_ADD(x)).Down_load_path1 = temp_result
                 ElseIf PackInput(super_ADD(x)).Down_load_path1.Contains("OLD for BAD") And (temp_result = no_download_link) = False Then
                     PackInput(super_ADD(x)).Down_load_path2 = PackInput(super_ADD(x)).Down_load_path1

@@ -245,13 +245,13 @@ skip_lang_check:
             ' characters. Example: length 23 with the last "|" at 18 gives 23 - 20 + 1 + 3 = 7,
             ' which is four dashes plus three. Mid$ returns fewer characters when a row is
             ' shorter.
-            Dim lpunknown As Integer = line11length(0) - (line11length(3) + 2) + 1 + 3 'InstallTime 3 extra digit
-            If FileType <> "ReferenceFile " Then Install_time_length_of_input_file = lpunknown
+            Dim InstallTime_length As Integer = line11length(0) - (line11length(3) + 2) + 1 + 3 'InstallTime 3 extra digit
+            If FileType <> "ReferenceFile " Then Install_time_length_of_input_file = InstallTime_length
             If FileType <> "ReferenceFile " Then
                 If EditionName.Contains("ProfessionalWMC") Then MediaCenter_is_Installed = True
             End If
             h = 13
-            Dim InstallTimeHeader As String
+            Dim InstallTimeText As String
             Do While templine < ainput.Length
                 Dim MyPack As Package
                 MyPack = Pack0
@@ -273,12 +273,12 @@ skip_lang_check:
                 MyPack.State = RTrim(MyPack.State)
                 MyPack.ReleaseType = Mid$(Txt1, line11length(2) + 2, line11length(3) - line11length(2) - 2)
                 MyPack.ReleaseType = RTrim(MyPack.ReleaseType)
-                If RTrim(Mid$(Txt1, line11length(3) + 2, lpunknown)) <> "" Then
-                    InstallTimeHeader = RTrim(Mid$(Txt1, line11length(3) + 2, lpunknown))
-                    If lpunknown <= 16 Then
-                        MyPack.InstallTime = InstallTimeHeader
+                If RTrim(Mid$(Txt1, line11length(3) + 2, InstallTime_length)) <> "" Then
+                    InstallTimeText = RTrim(Mid$(Txt1, line11length(3) + 2, InstallTime_length))
+                    If InstallTime_length <= 16 Then
+                        MyPack.InstallTime = InstallTimeText
                     Else
-                        MyPack.InstallTime = InstallTimeHeader
+                        MyPack.InstallTime = InstallTimeText
                     End If
                 Else
                     MyPack.InstallTime = ""
@@ -287,7 +287,7 @@ skip_lang_check:
                 ' dropped from the install time.
                 If MyPack.InstallTime.Contains("?") Then MyPack.InstallTime = MyPack.InstallTime.Replace("?", "")
                 Dim found_a_topLevelPack As Boolean = False
-                Dim found_a_winRePack As Boolean = False
+                Dim found_a_KBPack As Boolean = False
                 Dim LDR_Pack As Boolean = False
                 Dim checkname As String = ""
                 If Mid$(Txt1, 1, Len(CheckLine(14))) = CheckLine(14) Then
@@ -302,7 +302,7 @@ skip_lang_check:
                     MyPack.Identity = MyPack.Identity.Replace("LanguagePack-Update_for_KB2919355", "LanguagePack-Update_KB2919355")
                 End If
                 If Mid$(Txt1, 1, Len(CheckLine(15))) = CheckLine(15) Then
-                    found_a_winRePack = True
+                    found_a_KBPack = True
                     checkname = Mid$(MyPack.Identity, Len(CheckLine(15)) + 1)
                 Else
                     Dim pp As Long
@@ -311,7 +311,7 @@ skip_lang_check:
                     ' unless its name is exactly a number followed by "-TopLevel".
                     pp = InStr(MyPack.Identity, "_for_KB")
                     If pp > 0 Then
-                        found_a_winRePack = True
+                        found_a_KBPack = True
                         checkname = Mid$(MyPack.Identity, pp + Len("_for_KB"))
                         MyPack.StatusOfPack = "BAD"
                     End If
@@ -319,7 +319,7 @@ skip_lang_check:
 
                 ' Rows matching neither prefix are top-level packages named by their whole
                 ' identity.
-                If Not found_a_topLevelPack And Not found_a_winRePack Then
+                If Not found_a_topLevelPack And Not found_a_KBPack Then
                     found_a_topLevelPack = True
                     checkname = Mid$(MyPack.Identity, 1)
 
@@ -347,7 +347,7 @@ skip_lang_check:
                 ' lookups use Math.Abs, so both forms find the same update. Example: name
                 ' "2919355_BF" gives KB 2919355 and Name "BF_2919355", while a "BAD" "2919355"
                 ' gives KB -2919355.
-                If found_a_winRePack Then
+                If found_a_KBPack Then
                     If LDR_Pack And MyPack.StatusOfPack <> "BAD" Then
                         MyPack.KB = CLng(Val(Mid$(MyPack.Name, 1, Len(MyPack.Name) - Len("_BF"))))
                         MyPack.Name = "BF_" & MyPack.KB
@@ -362,7 +362,7 @@ skip_lang_check:
                             ' its number as KB. The jump skips the negation, and the top-level
                             ' Case Else keeps that KB because it only replaces a KB of 0.
                             If Pack_Name_Test & "-TopLevel" = MyPack.Name Then
-                                found_a_winRePack = False
+                                found_a_KBPack = False
                                 found_a_topLevelPack = True
                                 MyPack.KB = Pack_Name_Test
                                 GoTo Pack_is_verified

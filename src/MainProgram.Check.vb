@@ -222,7 +222,7 @@ Partial Module MainProgram
     Sub Apply_Check_Options()
         ' Either form's Continue ends the wait, so the cleanup boxes are read here.
         Check_for_superseded = getop2.CheckBox_superseded.Checked
-        Check_for_GDR_if_LDR_present = getop2.Check_SatisfyWU.Checked
+        Check_for_GDR_if_LDR_present = getop2.Check_GDR_LDR.Checked
         Get_SatisfyWU_Updates()
         Set_SatisfyWU_update_flag(PackRef, DataLinesRef)
         For k As Integer = 1 To DataLines
