@@ -127,7 +127,6 @@ Public Class FileDownloader
         Dim BufferLen As Integer = 512
         Dim Skip_Third_Link As Boolean = False
         Dim FileExistOfLink As file_exsists
-        Dim second_try As Boolean = False
 
 
         DownloadFileWithProgress = False
@@ -137,7 +136,6 @@ Public Class FileDownloader
 
 
         Try
-            ReDim arrData(BufferLen)
             ReDim arrData(BufferLen)
             Skip_Third_Link = False
             If URL1 = "" Then
@@ -163,7 +161,6 @@ Public Class FileDownloader
                         URL1 = URL1.Replace("http://fg.ds", "http://fg.v4")
                         Continue Do
                     End If
-                    Dim endLoop As Boolean = False
 
 
                     If URL1.Contains("OLD for BAD") Then Skip_Third_Link = True
@@ -180,8 +177,6 @@ Public Class FileDownloader
                             End If
                             URL1 = URL2
                             urlnum = 2
-                        Else
-                            endLoop = True
                         End If
                         Exit Do
                     End If
@@ -404,7 +399,6 @@ Public Class FileDownloader
     Private Sub Decompress_File(ByRef Reference_file As String, ByRef newFileName As String)
         Dim SourceLcn As New IO.FileInfo(Reference_file)
         Using SourceDll1 As IO.FileStream = SourceLcn.OpenRead
-            Dim sncFile As String = SourceLcn.FullName
             Using SN As IO.FileStream = System.IO.File.Create(newFileName)
 
                 Using decompressedStream As New IO.Compression.GZipStream(SourceDll1, IO.Compression.CompressionMode.Decompress)

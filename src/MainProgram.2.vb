@@ -58,12 +58,9 @@ Partial Module MainProgram
                         MyEncoding = Myunicode
                     End If
                 End If
-                ' FileClose takes a list of file numbers. Number 1 must be released before the
-                ' file is opened again as a text reader and before a later call reuses number 1
-                ' with FileOpen.
-                Dim aa() As Integer = New Integer(0) {}
-                aa(0) = 1
-                FileClose(aa)
+                ' Number 1 must be released before the file is opened again as a text reader and
+                ' before a later call reuses number 1 with FileOpen.
+                FileClose(1)
 
                 Dim objReader As IO.StreamReader
                 objReader = My.Computer.FileSystem.OpenTextFileReader(FileIn, MyEncoding)
@@ -255,7 +252,6 @@ skip_lang_check:
             Do While templine < ainput.Length
                 Dim MyPack As Package
                 MyPack = Pack0
-                If h = 13 Then h = h
                 ErrorText = "Bad File Format" & vbCrLf & "unexpected end of file in line : " & h + 1
                 Txt1 = ainput(templine)
                 templine = templine + 1

@@ -46,7 +46,7 @@ Public Class Get_FileName
 
         If OpenDialog.ShowDialog = DialogResult.OK Then
 
-            If CStr(OpenDialog.FileName) <> "" Then
+            If OpenDialog.FileName <> "" Then
                 Me.FileName.Text = OpenDialog.FileName
             End If
 
