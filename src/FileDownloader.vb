@@ -303,6 +303,16 @@ Public Class FileDownloader
                     If URL1.Contains("x86-x64") Then
                         Dim x64directory As String = ""
                         Dim ErrorLevel As Integer = 0
+                        If URL1.StartsWith("http://") Then
+                            ' over plain HTTP only the SHA-1 that ends the link's name vouches for the program run below
+                            Using Downloaded As IO.FileStream = IO.File.OpenRead(myTempFilename)
+                                If Not UCase(URL1).EndsWith("_" & BitConverter.ToString(Security.Cryptography.SHA1.Create().ComputeHash(Downloaded)).Replace("-", "") & ".EXE") Then
+                                    RaiseEvent FileDownloadFailed(Nothing, "Bad File Hash")
+                                    DownloadFileWithProgress = False
+                                    Exit Function
+                                End If
+                            End Using
+                        End If
                         Dim new_temp_filename As String = myTempFilename & ".exe"
                         IO.File.Move(myTempFilename, new_temp_filename)
                         myTempFilename = new_temp_filename

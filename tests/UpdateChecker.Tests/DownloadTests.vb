@@ -59,4 +59,30 @@ Public Class DownloadTests
             Directory.Delete(Path.GetDirectoryName(repo), True)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub An_x86_x64_program_over_plain_HTTP_runs_only_when_its_link_names_its_SHA1()
+        Dim server As StandInServer.StandInServer = Nothing
+        Dim repo As String = Start_StandIn(server)
+        Try
+            Dim Program() As Byte = New Byte(2999) {}
+            Dim Hash As String = BitConverter.ToString(Security.Cryptography.SHA1.Create().ComputeHash(Program)).Replace("-", "")
+            Dim Failures As New List(Of String)
+            For Each Named As String In {Hash, StrDup(40, "0"c)}
+                Dim Link As String = "http://download.windowsupdate.com/d/ftpk/NDP471-KB4033342-x86-x64-AllOS-ARA_" & Named & ".exe"
+                Dim file As String = Path.Combine(Path.GetDirectoryName(repo), "download.windowsupdate.com", "d", "ftpk", Path.GetFileName(Link))
+                Directory.CreateDirectory(Path.GetDirectoryName(file))
+                System.IO.File.WriteAllBytes(file, Program)
+                Dim downloader As New FileDownloader()
+                AddHandler downloader.FileDownloadFailed, Sub(ex, msg) Failures.Add(msg)
+                Assert.False(downloader.DownloadFileWithProgress(Link, "", "", repo, 1, "lp.msu"))
+            Next
+            ' here the matching program is run and fails as it can't run on this system
+            Assert.NotEqual("Bad File Hash", Failures(0))
+            Assert.Equal("Bad File Hash", Failures(1))
+        Finally
+            server.Stop()
+            Directory.Delete(Path.GetDirectoryName(repo), True)
+        End Try
+    End Sub
 End Class
