@@ -175,7 +175,7 @@ New_version_found:
                     download.getout = getout
                     Download_Thread = New Thread(AddressOf download.DownLoad_BRITENIX_Version)
                     Download_Thread.Priority = ThreadPriority.Lowest 'niedriges Prio
-                    temp_filepath.URL1 = "http://patch-portal.example/download/BRITENIX W8.1 UpdateChecker-Beta-v." & version_link & ".zip"
+                    temp_filepath.URL1 = "https://patch-portal.example/download/BRITENIX W8.1 UpdateChecker-Beta-v." & version_link & ".zip"
                     temp_filepath.URL2 = ""
                     temp_filepath.URL3 = ""
                     temp_filepath.FilePath = IO.Directory.GetCurrentDirectory()

@@ -7,7 +7,7 @@ Partial Module MainProgram
     Public Const Melnetia_Update_List_version_DATE As Double = 8.681498702029443E+16
     Public Const BritenixDownloadUrl As String = "http://www.tool-home.example/download"
     Public Const BritenixSearchUrl As String = "http://www.tool-home.example/searchapi1.php?pattern="
-    Public Const BritenixW81VersionFile As String = "http://www.tool-home.example/version/BRITENIX_W81.txt"
+    Public Const BritenixW81VersionFile As String = "https://www.tool-home.example/version/BRITENIX_W81.txt"
     Public Const britenix_special As String = "http://www.tool-home.example/"
     Public Const Update_HistoryUrl As String = "https://support.microsoft.com/help/24717"
     Public Const no_download_link As String = "no download link"

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Stand-in for the download and version hosts, which can't be reached here. It is an HTTP proxy
+''' Stand-in for the download hosts, which can't be reached here. It is an HTTP proxy
 ''' on loopback that answers "GET http://host/path" from the file FOLDER/host/path: 200 with
 ''' Content-Length and Last-Modified, or a real 404 for anything it doesn't hold (HTTPS tunnels
 ''' included). Clients that close early (the program's FileExists, a cancelled download) are

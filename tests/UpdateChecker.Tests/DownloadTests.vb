@@ -85,4 +85,21 @@ Public Class DownloadTests
             Directory.Delete(Path.GetDirectoryName(repo), True)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub The_version_check_asks_its_host_through_a_TLS_tunnel()
+        Dim server As StandInServer.StandInServer = Nothing
+        Dim repo As String = Start_StandIn(server)
+        Dim Shown As TextWriter = Console.Out
+        Dim Requests As New StringWriter()
+        Console.SetOut(TextWriter.Synchronized(Requests))
+        Try
+            New_version_avalible()
+            Assert.Contains("CONNECT www.tool-home.example:443 ", Requests.ToString())
+        Finally
+            Console.SetOut(Shown)
+            server.Stop()
+            Directory.Delete(Path.GetDirectoryName(repo), True)
+        End Try
+    End Sub
 End Class
